@@ -1,0 +1,46 @@
+Option Strict Off
+Option Explicit On
+
+Partial Friend Class Form1
+	Inherits System.Windows.Forms.Form
+    Private Sub Form1_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+        Dim KeyCode As Integer = eventArgs.KeyCode
+        ' Modifier bits start at &H10000, so this yields 1 for Shift, 2 for Control and 4 for Alt.
+        Dim Shift As Integer = eventArgs.KeyData \ &H10000
+
+        Select Case KeyCode
+
+            ' With Tate_On = 1 the screen is rotated, so each arrow stops the turned axis; any
+            ' value besides 0 and 1 stops nothing.
+            Case System.Windows.Forms.Keys.Up
+                If Tate_On = 0 Then myjiki1.UPscr(0)
+                If Tate_On = 1 Then myjiki1.RIGHTscr(0)
+
+
+            Case System.Windows.Forms.Keys.Down
+                If Tate_On = 0 Then myjiki1.DOWNscr(0)
+                If Tate_On = 1 Then myjiki1.LEFTscr(0)
+
+            Case System.Windows.Forms.Keys.Left
+                If Tate_On = 0 Then myjiki1.LEFTscr(0)
+                If Tate_On = 1 Then myjiki1.UPscr(0)
+
+            Case System.Windows.Forms.Keys.Right
+                If Tate_On = 0 Then myjiki1.RIGHTscr(0)
+                If Tate_On = 1 Then myjiki1.DOWNscr(0)
+
+            ' Releasing any of B, Z or Space stops normal fire, even while another is held.
+            Case System.Windows.Forms.Keys.B
+                myjikishot1_On = 0
+            Case System.Windows.Forms.Keys.Z
+                myjikishot1_On = 0
+            Case System.Windows.Forms.Keys.X
+                Module1.M6 = 0
+            Case System.Windows.Forms.Keys.C
+                Module1.M7 = 0
+            Case System.Windows.Forms.Keys.Space
+                myjikishot1_On = 0
+        End Select
+    End Sub
+
+End Class
