@@ -9,6 +9,36 @@ Partial Friend Class Form1
     Sub BonBonBee1(ByRef f)
         Bee1(f).BonBon = 1
     End Sub
+    ''' <summary>
+    ''' Arms bee n at the right edge of the field, only while it is idle, so the calls repeated
+    ''' over a wave window bring it back each time it retires. The plan ChNo moves its lane.
+    ''' </summary>
+    Sub PutBee1(ByVal n As Integer)
+        If Bee1(n).Active = 0 Then
+            Bee1(n).Active = -1
+            Bee1(n).BonBon = 0
+            Bee1(n).BeeBonCount = 0
+            Bee1(n).Mt = 0
+            Bee1(n).X = 640
+            ' Bee 1 (pattern 1) drifts down and bee 2 (pattern 2) up, so they start high and low.
+            ' Bees 5 and 7 (patterns 3 and 5) dive 280 down and 6 and 8 (4 and 6) 280 up before
+            ' they circle. The others fly across in one of three lanes.
+            Select Case n
+                Case 1
+                    Bee1(n).Y = 20 * Bee1Hensuu.ChNo
+                Case 2
+                    Bee1(n).Y = 300 - 20 * Bee1Hensuu.ChNo
+                Case 5, 7
+                    Bee1(n).Y = -240
+                Case 6, 8
+                    Bee1(n).Y = 540
+                Case Else
+                    Bee1(n).Y = 60 + 80 * ((n + Bee1Hensuu.ChNo) Mod 3)
+            End Select
+            ' MoveBee1 moves the pattern 0 bees left by Xinc a tick.
+            Bee1(n).Xinc = 4 + Bee1Hensuu.ChNo
+        End If
+    End Sub
     Sub PutBeeBal1(ByRef f)
         ' f is ByRef and used as the loop counter, so the caller's variable ends at 30. Each bee
         ' shoots only into its own slot with the same index.
@@ -313,6 +343,122 @@ Partial Friend Class Form1
             Boss1_Val36_1_1_1_dy(Kazu) = 16
             Boss1_Val36_1_1_1_active(Kazu) = 1
         End If
+    End Sub
+
+    ' The Val36 rings. Each call of a Set puts the next slot of its group, starting over past 36,
+    ' and slot k heads k x 10 degrees. _1_1_1 to _1_1_4 leave four points 50 above, below, left
+    ' and right of the boss's middle (X + 192, Y + 172), turning one way; _1_2_1 to _1_2_4 leave
+    ' the same points turning the other way; e_1_1 leaves the middle, turning the first way.
+    Sub SetBoss1Val36_1_1_1()
+        Boss1_Val36_1_1_1_cnt += 1
+        If Boss1_Val36_1_1_1_cnt > 36 Then Boss1_Val36_1_1_1_cnt = 0
+        PutBoss1Val36_1_1_1(Boss1_Val36_1_1_1_cnt)
+    End Sub
+    Sub SetBoss1Val36_1_1_2()
+        Boss1_Val36_1_1_2_cnt += 1
+        If Boss1_Val36_1_1_2_cnt > 36 Then Boss1_Val36_1_1_2_cnt = 0
+        PutBoss1Val36(Boss1_Val36_1_1_2_cnt, Boss1_Val36_1_1_2_x, Boss1_Val36_1_1_2_y, Boss1_Val36_1_1_2_dx, Boss1_Val36_1_1_2_dy, Boss1_Val36_1_1_2_active, 192, 222)
+    End Sub
+    Sub SetBoss1Val36_1_1_3()
+        Boss1_Val36_1_1_3_cnt += 1
+        If Boss1_Val36_1_1_3_cnt > 36 Then Boss1_Val36_1_1_3_cnt = 0
+        PutBoss1Val36(Boss1_Val36_1_1_3_cnt, Boss1_Val36_1_1_3_x, Boss1_Val36_1_1_3_y, Boss1_Val36_1_1_3_dx, Boss1_Val36_1_1_3_dy, Boss1_Val36_1_1_3_active, 142, 172)
+    End Sub
+    Sub SetBoss1Val36_1_1_4()
+        Boss1_Val36_1_1_4_cnt += 1
+        If Boss1_Val36_1_1_4_cnt > 36 Then Boss1_Val36_1_1_4_cnt = 0
+        PutBoss1Val36(Boss1_Val36_1_1_4_cnt, Boss1_Val36_1_1_4_x, Boss1_Val36_1_1_4_y, Boss1_Val36_1_1_4_dx, Boss1_Val36_1_1_4_dy, Boss1_Val36_1_1_4_active, 242, 172)
+    End Sub
+    Sub SetBoss1Val36_1_2_1()
+        Boss1_Val36_1_2_1_cnt += 1
+        If Boss1_Val36_1_2_1_cnt > 36 Then Boss1_Val36_1_2_1_cnt = 0
+        PutBoss1Val36(Boss1_Val36_1_2_1_cnt, Boss1_Val36_1_2_1_x, Boss1_Val36_1_2_1_y, Boss1_Val36_1_2_1_dx, Boss1_Val36_1_2_1_dy, Boss1_Val36_1_2_1_active, 192, 122)
+    End Sub
+    Sub SetBoss1Val36_1_2_2()
+        Boss1_Val36_1_2_2_cnt += 1
+        If Boss1_Val36_1_2_2_cnt > 36 Then Boss1_Val36_1_2_2_cnt = 0
+        PutBoss1Val36(Boss1_Val36_1_2_2_cnt, Boss1_Val36_1_2_2_x, Boss1_Val36_1_2_2_y, Boss1_Val36_1_2_2_dx, Boss1_Val36_1_2_2_dy, Boss1_Val36_1_2_2_active, 192, 222)
+    End Sub
+    Sub SetBoss1Val36_1_2_3()
+        Boss1_Val36_1_2_3_cnt += 1
+        If Boss1_Val36_1_2_3_cnt > 36 Then Boss1_Val36_1_2_3_cnt = 0
+        PutBoss1Val36(Boss1_Val36_1_2_3_cnt, Boss1_Val36_1_2_3_x, Boss1_Val36_1_2_3_y, Boss1_Val36_1_2_3_dx, Boss1_Val36_1_2_3_dy, Boss1_Val36_1_2_3_active, 142, 172)
+    End Sub
+    Sub SetBoss1Val36_1_2_4()
+        Boss1_Val36_1_2_4_cnt += 1
+        If Boss1_Val36_1_2_4_cnt > 36 Then Boss1_Val36_1_2_4_cnt = 0
+        PutBoss1Val36(Boss1_Val36_1_2_4_cnt, Boss1_Val36_1_2_4_x, Boss1_Val36_1_2_4_y, Boss1_Val36_1_2_4_dx, Boss1_Val36_1_2_4_dy, Boss1_Val36_1_2_4_active, 242, 172)
+    End Sub
+    Sub SetBoss1Val36e_1_1()
+        Boss1_Val36e_1_1_cnt += 1
+        If Boss1_Val36e_1_1_cnt > 36 Then Boss1_Val36e_1_1_cnt = 0
+        PutBoss1Val36(Boss1_Val36e_1_1_cnt, Boss1_Val36e_1_1_x, Boss1_Val36e_1_1_y, Boss1_Val36e_1_1_dx, Boss1_Val36e_1_1_dy, Boss1_Val36e_1_1_active, 192, 172)
+    End Sub
+
+    ' Puts slot Kazu of one group at (Boss1.X + ox, Boss1.Y + oy), as PutBoss1Val36_1_1_1 does.
+    Private Sub PutBoss1Val36(ByVal Kazu As Integer, ByVal x() As Integer, ByVal y() As Integer, ByVal dx() As Integer, ByVal dy() As Integer, ByVal active() As Integer, ByVal ox As Integer, ByVal oy As Integer)
+        If active(Kazu) = 0 Then
+            x(Kazu) = Boss1.X + ox
+            y(Kazu) = Boss1.Y + oy
+            dx(Kazu) = 16
+            dy(Kazu) = 16
+            active(Kazu) = 1
+        End If
+    End Sub
+
+    Sub MoveBoss1Val36_1_1_1()
+        MoveBoss1Val36(Boss1_Val36_1_1_1_x, Boss1_Val36_1_1_1_y, Boss1_Val36_1_1_1_dx, Boss1_Val36_1_1_1_dy, Boss1_Val36_1_1_1_active, 1)
+    End Sub
+    Sub MoveBoss1Val36_1_1_2()
+        MoveBoss1Val36(Boss1_Val36_1_1_2_x, Boss1_Val36_1_1_2_y, Boss1_Val36_1_1_2_dx, Boss1_Val36_1_1_2_dy, Boss1_Val36_1_1_2_active, 1)
+    End Sub
+    Sub MoveBoss1Val36_1_1_3()
+        MoveBoss1Val36(Boss1_Val36_1_1_3_x, Boss1_Val36_1_1_3_y, Boss1_Val36_1_1_3_dx, Boss1_Val36_1_1_3_dy, Boss1_Val36_1_1_3_active, 1)
+    End Sub
+    Sub MoveBoss1Val36_1_1_4()
+        MoveBoss1Val36(Boss1_Val36_1_1_4_x, Boss1_Val36_1_1_4_y, Boss1_Val36_1_1_4_dx, Boss1_Val36_1_1_4_dy, Boss1_Val36_1_1_4_active, 1)
+    End Sub
+    Sub MoveBoss1Val36_1_2_1()
+        MoveBoss1Val36(Boss1_Val36_1_2_1_x, Boss1_Val36_1_2_1_y, Boss1_Val36_1_2_1_dx, Boss1_Val36_1_2_1_dy, Boss1_Val36_1_2_1_active, -1)
+    End Sub
+    Sub MoveBoss1Val36_1_2_2()
+        MoveBoss1Val36(Boss1_Val36_1_2_2_x, Boss1_Val36_1_2_2_y, Boss1_Val36_1_2_2_dx, Boss1_Val36_1_2_2_dy, Boss1_Val36_1_2_2_active, -1)
+    End Sub
+    Sub MoveBoss1Val36_1_2_3()
+        MoveBoss1Val36(Boss1_Val36_1_2_3_x, Boss1_Val36_1_2_3_y, Boss1_Val36_1_2_3_dx, Boss1_Val36_1_2_3_dy, Boss1_Val36_1_2_3_active, -1)
+    End Sub
+    Sub MoveBoss1Val36_1_2_4()
+        MoveBoss1Val36(Boss1_Val36_1_2_4_x, Boss1_Val36_1_2_4_y, Boss1_Val36_1_2_4_dx, Boss1_Val36_1_2_4_dy, Boss1_Val36_1_2_4_active, -1)
+    End Sub
+    Sub MoveBoss1Val36e_1_1()
+        MoveBoss1Val36(Boss1_Val36e_1_1_x, Boss1_Val36e_1_1_y, Boss1_Val36e_1_1_dx, Boss1_Val36e_1_1_dy, Boss1_Val36e_1_1_active, 1)
+    End Sub
+
+    ' Moves the live slots of one group, slot k by dx and dy along turn x k x 10 degrees, retires
+    ' those that leave the 640x360 field, and costs the craft a life on a hit as ShotBoss1_Val1
+    ' does.
+    Private Sub MoveBoss1Val36(ByVal x() As Integer, ByVal y() As Integer, ByVal dx() As Integer, ByVal dy() As Integer, ByVal active() As Integer, ByVal turn As Integer)
+        Dim k As Integer
+        For k = 0 To 36
+            If active(k) = 1 Then
+                x(k) = x(k) + CInt(dx(k) * Math.Cos(turn * k * 10 * Math.PI / 180))
+                y(k) = y(k) + CInt(dy(k) * Math.Sin(turn * k * 10 * Math.PI / 180))
+                If x(k) + 16 < 0 Or x(k) > 640 Or y(k) + 16 < 0 Or y(k) > 360 Then
+                    active(k) = 0
+                End If
+            End If
+            If y(k) > 0 Then
+                If (Flyer.Active Or Flyer.BonBon = 0) Then
+                    If (4 <= x(k) - Flyer.X And x(k) - Flyer.X <= 30) Then
+                        If (4 <= y(k) - Flyer.Y And y(k) - Flyer.Y <= 30) Then
+                            Call BonBonFly()
+                            Flyer.Life = Flyer.Life - 1
+                            txtLife.Text = CStr(Flyer.Life)
+                        End If
+                    End If
+                End If
+            End If
+        Next k
     End Sub
 End Class
 

@@ -94,6 +94,134 @@ Partial Friend Class Form1
 
         Next i
     End Sub
+    ''' <summary>
+    ''' Sets 1 to 3 count like PutBossRay4: calls 1 to 30 after a reset each place the ray with
+    ''' that index, calls 31 to 99 place nothing, and the hundredth call frees the set.
+    ''' </summary>
+    Public Sub PutBossRay1()
+        Boss1.RaySetCount1 += 1
+        If Boss1.RaySetCount1 <= 30 Then Put_BossRay1(Boss1.RaySetCount1)
+        If Boss1.RaySetCount1 >= 100 Then
+            Boss1.RaySetCount1 = 0
+            BossRaySet1.Active = 0
+        End If
+    End Sub
+    Public Sub PutBossRay2()
+        Boss1.RaySetCount2 += 1
+        If Boss1.RaySetCount2 <= 30 Then Put_BossRay2(Boss1.RaySetCount2)
+        If Boss1.RaySetCount2 >= 100 Then
+            Boss1.RaySetCount2 = 0
+            BossRaySet2.Active = 0
+        End If
+    End Sub
+    Public Sub PutBossRay3()
+        Boss1.RaySetCount3 += 1
+        If Boss1.RaySetCount3 <= 30 Then Put_BossRay3(Boss1.RaySetCount3)
+        If Boss1.RaySetCount3 >= 100 Then
+            Boss1.RaySetCount3 = 0
+            BossRaySet3.Active = 0
+        End If
+    End Sub
+
+    ' Each set's stream starts at its own height: set 1 is 20 above set 4's, set 2 20 below,
+    ' set 3 30 above, while set 5 is 10 below and set 6 10 above.
+    Public Sub Put_BossRay1(ByRef i)
+        Put_BossRay(BossRay1(i), BossRaySet1, -20)
+    End Sub
+    Public Sub Put_BossRay2(ByRef i)
+        Put_BossRay(BossRay2(i), BossRaySet2, 20)
+    End Sub
+    Public Sub Put_BossRay3(ByRef i)
+        Put_BossRay(BossRay3(i), BossRaySet3, -30)
+    End Sub
+    Public Sub Put_BossRay4(ByRef i)
+        Put_BossRay(BossRay4(i), BossRaySet4, 0)
+    End Sub
+
+    ' As Put_BossRay5 and 6: an idle ray starts 30 right of the set and 17 + dy below it.
+    Private Sub Put_BossRay(ByRef r As RayStructure, ByRef s As RaySetStructure, ByVal dy As Integer)
+        If r.Active = 0 Then
+            r.Active = -1
+            r.Y = s.Y + 17 + dy
+            r.X = s.X + 30
+            r.AddCnt = 11
+            r.DR2 = 3.14!
+        End If
+    End Sub
+
+    Public Sub Put_BossRaySet1()
+        Put_BossRaySet(BossRaySet1)
+    End Sub
+    Public Sub Put_BossRaySet2()
+        Put_BossRaySet(BossRaySet2)
+    End Sub
+    Public Sub Put_BossRaySet3()
+        Put_BossRaySet(BossRaySet3)
+    End Sub
+    Public Sub Put_BossRaySet4()
+        Put_BossRaySet(BossRaySet4)
+    End Sub
+
+    ' As Put_BossRaySet5 and 6: a free set is marked in use and, while the boss is active, takes
+    ' its origin from the boss.
+    Private Sub Put_BossRaySet(ByRef s As RaySetStructure)
+        If s.Active = 0 Then
+            s.Active = -1
+            If Boss1.Active = -1 Then
+                s.Y = Boss1.Y + 135 + 20
+                s.X = Boss1.X + 135 + 20 + 30
+            End If
+        End If
+    End Sub
+
+    ' Set 1 turns the other way from set 4 at the same rates; sets 2 and 3 turn slowly at
+    ' 0.020943951 (3.14 after 150 frames), 2 the way of set 6 and 3 the way of set 5, and leave
+    ' through the top or bottom as those do.
+    Public Sub Move_BossRay1(ByRef i)
+        Move_BossRay(BossRay1, BossRaySet1, -0.10466667!, -0.013652175!, False)
+    End Sub
+    Public Sub Move_BossRay2(ByRef i)
+        Move_BossRay(BossRay2, BossRaySet2, 0.10466667!, 0.020943951!, True)
+    End Sub
+    Public Sub Move_BossRay3(ByRef i)
+        Move_BossRay(BossRay3, BossRaySet3, -0.10466667!, -0.020943951!, True)
+    End Sub
+
+    ' As Move_BossRay4 to 6: a ray turns by fast while it is level with or past the set's X + 30
+    ' and by slow behind it, retires off the left edge and, with edges, off the top or bottom
+    ' while X is 304 or less, and explodes a bee it touches for a point.
+    Private Sub Move_BossRay(ByVal r() As RayStructure, ByRef s As RaySetStructure, ByVal fast As Single, ByVal slow As Single, ByVal edges As Boolean)
+        Dim i, u As Integer
+        For i = 0 To 30
+            If r(i).Active = -1 Then
+                r(i).X -= CInt(r(i).AddCnt * Math.Cos(r(i).DR2))
+                r(i).Y += CInt(r(i).AddCnt * Math.Sin(r(i).DR2))
+            End If
+
+            If r(i).X >= s.X + 30 Then
+                r(i).DR2 = r(i).DR2 + fast
+            Else
+                r(i).DR2 = r(i).DR2 + slow
+            End If
+
+            If r(i).X <= -16 Or (edges And r(i).X <= 304 And (r(i).Y <= -16 Or r(i).Y >= 360)) Then
+                r(i).Active = 0
+            End If
+
+            For u = 0 To 29
+                If Bee1(u).Active And Bee1(u).BonBon = 0 Then
+                    If -56 <= Bee1(u).X - r(i).X And Bee1(u).X - r(i).X <= 4 Then
+                        If -56 <= Bee1(u).Y - r(i).Y And Bee1(u).Y - r(i).Y <= 4 Then
+                            BonBonBee1(u)
+                            Flyer.Score += 1
+                            txtScore.Text = Flyer.Score
+                        End If
+                    End If
+                End If
+            Next u
+        Next i
+    End Sub
+
     Public Sub Put_BossRaySet5()
 
         ' The set is moved only while free, so rays already in flight keep their origin. If the

@@ -114,6 +114,84 @@ Partial Class Form1
 
     End Sub
 
+    ''' <summary>
+    ''' Arms slots Kazu to Kazu+6 as one fan of seven, like PutBoss1_Val5. Callers pass 0, 7, 14,
+    ''' 21 or 28 to cover slots 0 to 34.
+    ''' </summary>
+    Public Sub PutBoss1_Val7(ByRef Kazu)
+
+        Dim k As Integer
+        For k = 0 To 6
+            If Boss1_Val7(Kazu + k).Active = 0 Then Boss1_Val7(Kazu + k).Active = -1
+
+            ' The middle bullet starts 200 right of the boss and the outer ones up to 27 further,
+            ' spreading 3, 2 and 1 a tick above and below it.
+            If Boss1.Active Then
+                Boss1_Val7(Kazu + k).Y = Boss1.Y + 172
+                Boss1_Val7(Kazu + k).X = Boss1.X + 200 + 3 * (k - 3) * (k - 3)
+                Boss1_Val7(Kazu + k).Yinc = k - 3
+                Boss1_Val7(Kazu + k).Xinc = -6
+            End If
+        Next k
+
+    End Sub
+
+    ''' <summary>
+    ''' Call once per tick, like SetBoss1_Val5: fans fire at counts 10 to 50 and the count wraps
+    ''' at 100.
+    ''' </summary>
+    Public Sub SetBoss1_Val7()
+
+        Boss1.Boss_Val7_St = Boss1.Boss_Val7_St + 1
+
+        If Boss1.Boss_Val7_St = 10 Then PutBoss1_Val7(0)
+        If Boss1.Boss_Val7_St = 20 Then PutBoss1_Val7(7)
+        If Boss1.Boss_Val7_St = 30 Then PutBoss1_Val7(14)
+        If Boss1.Boss_Val7_St = 40 Then PutBoss1_Val7(21)
+        If Boss1.Boss_Val7_St = 50 Then PutBoss1_Val7(28)
+
+        If Not (Boss1.Boss_Val7_St < 100) Then Boss1.Boss_Val7_St = 0
+
+    End Sub
+
+    ''' <summary>
+    ''' Same movement, bounds and hit rules as ShotBoss1_Val5, over the 35 slots of Boss1_Val7.
+    ''' </summary>
+    Public Sub ShotBoss1_Val7(ByRef v)
+
+        For v = 0 To 34
+
+            If Boss1_Val7(v).Active Then
+                Boss1_Val7(v).X = Boss1_Val7(v).X + Boss1_Val7(v).Xinc
+                Boss1_Val7(v).Y = Boss1_Val7(v).Y + Boss1_Val7(v).Yinc
+            End If
+
+            If ((Boss1_Val7(v).X + 16 < 0) Or (Boss1_Val7(v).X > 640)) Then
+
+                Boss1_Val7(v).Active = 0
+
+            ElseIf ((Boss1_Val7(v).Y + 16 < 0) Or (Boss1_Val7(v).Y > 360)) Then
+
+                Boss1_Val7(v).Active = 0
+
+            End If
+
+            If Boss1_Val7(v).Y > 0 Then
+                If Flyer.Active Or Flyer.BonBon = 0 Then
+                    If (4 <= (Boss1_Val7(v).X - Flyer.X) And (Boss1_Val7(v).X - Flyer.X) <= 30) Then
+                        If (4 <= (Boss1_Val7(v).Y - Flyer.Y) And (Boss1_Val7(v).Y - Flyer.Y) <= 30) Then
+                            BonBonFly()
+                            Flyer.Life = Flyer.Life - 1
+                            txtLife.Text = Flyer.Life
+                        End If
+                    End If
+                End If
+            End If
+
+        Next v
+
+    End Sub
+
     Public Sub PutBoss1_Val5_1(ByRef Kazu)
 
         If Boss1_Val5_1(Kazu).Active = 0 Then Boss1_Val5_1(Kazu).Active = -1

@@ -155,7 +155,7 @@ Partial Class Form1
 
             ' BackgroundLoop repeats the file until Audio.Stop is called. The path is relative to
             ' the working directory. Music plays only when Bgm_On is exactly 1.
-            My.Computer.Audio.Play("sound\bgm01.wav", Microsoft.VisualBasic.AudioPlayMode.BackgroundLoop)
+            My.Computer.Audio.Play("sound/bgm01.wav", Microsoft.VisualBasic.AudioPlayMode.BackgroundLoop)
 
         End If
 
@@ -244,7 +244,7 @@ Partial Class Form1
         My.Computer.Audio.Stop()
 
         If Bgm_On = 1 Then
-            My.Computer.Audio.Play("sound\bgm02.wav", Microsoft.VisualBasic.AudioPlayMode.BackgroundLoop)
+            My.Computer.Audio.Play("sound/bgm02.wav", Microsoft.VisualBasic.AudioPlayMode.BackgroundLoop)
         End If
 
 
@@ -690,7 +690,7 @@ Partial Class Form1
         My.Computer.Audio.Stop()
 
         If Bgm_On = 1 Then
-            My.Computer.Audio.Play("sound\bgm03.wav", Microsoft.VisualBasic.AudioPlayMode.BackgroundLoop)
+            My.Computer.Audio.Play("sound/bgm03.wav", Microsoft.VisualBasic.AudioPlayMode.BackgroundLoop)
         End If
 
     End Sub
@@ -711,7 +711,7 @@ Partial Class Form1
         My.Computer.Audio.Stop()
 
         If Bgm_On = 1 Then
-            My.Computer.Audio.Play("sound\bgm04.wav", Microsoft.VisualBasic.AudioPlayMode.BackgroundLoop)
+            My.Computer.Audio.Play("sound/bgm04.wav", Microsoft.VisualBasic.AudioPlayMode.BackgroundLoop)
         End If
     End Sub
 
@@ -731,7 +731,7 @@ Partial Class Form1
         My.Computer.Audio.Stop()
 
         If Bgm_On = 1 Then
-            My.Computer.Audio.Play("sound\bgm05.wav", Microsoft.VisualBasic.AudioPlayMode.BackgroundLoop)
+            My.Computer.Audio.Play("sound/bgm05.wav", Microsoft.VisualBasic.AudioPlayMode.BackgroundLoop)
         End If
     End Sub
 

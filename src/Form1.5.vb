@@ -34,8 +34,7 @@ Partial Friend Class Form1
 
         '***  AE   ドライブ、ディレクトリの設定
 
-        ChDrive(My.Application.Info.DirectoryPath)
-        ' The FromFile paths below are relative ("gbmp\..."), so they resolve against the current
+        ' The FromFile paths below are relative ("gbmp/..."), so they resolve against the current
         ' directory. This change to the program folder must come before them, or loading depends
         ' on where the process was started.
         ChDir(My.Application.Info.DirectoryPath)
@@ -44,102 +43,102 @@ Partial Friend Class Form1
 
         '***  全てのイメージを取得
 
-        picTitle0.Image = System.Drawing.Image.FromFile("gbmp\Title0y.png")
+        picTitle0.Image = System.Drawing.Image.FromFile("gbmp/Title0y.png")
         ' Image.FromFile throws when a file is missing or is not a readable image. There is no Try
         ' here, so one absent file ends Load before the timer is enabled. Each file also stays
         ' locked while its Image is in use.
-        picTitle1.Image = System.Drawing.Image.FromFile("gbmp\Title1y.png")
-        picTitle2.Image = System.Drawing.Image.FromFile("gbmp\Title2y.png")
-        picTitle3.Image = System.Drawing.Image.FromFile("gbmp\Title3y.png")
+        picTitle1.Image = System.Drawing.Image.FromFile("gbmp/Title1y.png")
+        picTitle2.Image = System.Drawing.Image.FromFile("gbmp/Title2y.png")
+        picTitle3.Image = System.Drawing.Image.FromFile("gbmp/Title3y.png")
 
-        picBack0.Image = System.Drawing.Image.FromFile("gbmp\Back1ywk1_1.png")
-        picBack1.Image = System.Drawing.Image.FromFile("gbmp\Back2ywk1_1.png")
-        picBack2.Image = System.Drawing.Image.FromFile("gbmp\Back3ywk1_1.png")
-        picBack3.Image = System.Drawing.Image.FromFile("gbmp\Back4ywk1_1.png")
-        picBack4.Image = System.Drawing.Image.FromFile("gbmp\Back5ywk1_1.png")
+        picBack0.Image = System.Drawing.Image.FromFile("gbmp/Back1ywk1_1.png")
+        picBack1.Image = System.Drawing.Image.FromFile("gbmp/Back2ywk1_1.png")
+        picBack2.Image = System.Drawing.Image.FromFile("gbmp/Back3ywk1_1.png")
+        picBack3.Image = System.Drawing.Image.FromFile("gbmp/Back4ywk1_1.png")
+        picBack4.Image = System.Drawing.Image.FromFile("gbmp/Back5ywk1_1.png")
 
-        picWork.Image = System.Drawing.Image.FromFile("gbmp\Back1yw1_1.png")
+        picWork.Image = System.Drawing.Image.FromFile("gbmp/Back1yw1_1.png")
 
         ' picWork and picGame read the same file, but each FromFile call makes its own Image, so
         ' drawing onto one does not change the other.
-        picGame.Image = System.Drawing.Image.FromFile("gbmp\Back1yw1_1.png")
+        picGame.Image = System.Drawing.Image.FromFile("gbmp/Back1yw1_1.png")
 
-        picFlyer.Image = System.Drawing.Image.FromFile("gbmp\MyJet1y.png")
-        picFlyer1_op1.Image = System.Drawing.Image.FromFile("gbmp\MyJet1y_op1.png")
+        picFlyer.Image = System.Drawing.Image.FromFile("gbmp/MyJet1y.png")
+        picFlyer1_op1.Image = System.Drawing.Image.FromFile("gbmp/MyJet1y_op1.png")
 
-        picMyRay1.Image = System.Drawing.Image.FromFile("gbmp\MyRay1_0.png")
+        picMyRay1.Image = System.Drawing.Image.FromFile("gbmp/MyRay1_0.png")
         ' picMyRay1 and picMyRay1_0 also share a file but hold separate Image objects.
-        picMyRay1_0.Image = System.Drawing.Image.FromFile("gbmp\MyRay1_0.png")
-        picMyRay1_1.Image = System.Drawing.Image.FromFile("gbmp\MyRay1_1.png")
-        picMyRay1_2.Image = System.Drawing.Image.FromFile("gbmp\MyRay1_2.png")
-        picMyRay1_3.Image = System.Drawing.Image.FromFile("gbmp\MyRay1_3.png")
-        picMyRay1_4.Image = System.Drawing.Image.FromFile("gbmp\MyRay1_4.png")
+        picMyRay1_0.Image = System.Drawing.Image.FromFile("gbmp/MyRay1_0.png")
+        picMyRay1_1.Image = System.Drawing.Image.FromFile("gbmp/MyRay1_1.png")
+        picMyRay1_2.Image = System.Drawing.Image.FromFile("gbmp/MyRay1_2.png")
+        picMyRay1_3.Image = System.Drawing.Image.FromFile("gbmp/MyRay1_3.png")
+        picMyRay1_4.Image = System.Drawing.Image.FromFile("gbmp/MyRay1_4.png")
 
-        picShot1.Image = System.Drawing.Image.FromFile("gbmp\MyShot1y.png")
-        picSbf1.Image = System.Drawing.Image.FromFile("gbmp\Myshot1yg.png")
+        picShot1.Image = System.Drawing.Image.FromFile("gbmp/MyShot1y.png")
+        picSbf1.Image = System.Drawing.Image.FromFile("gbmp/Myshot1yg.png")
 
-        picLock1_1.Image = System.Drawing.Image.FromFile("gbmp\Lock1_1.png")
-        picLock1_2.Image = System.Drawing.Image.FromFile("gbmp\Lock1_2.png")
-        picLock1_3.Image = System.Drawing.Image.FromFile("gbmp\Lock1_3.png")
+        picLock1_1.Image = System.Drawing.Image.FromFile("gbmp/Lock1_1.png")
+        picLock1_2.Image = System.Drawing.Image.FromFile("gbmp/Lock1_2.png")
+        picLock1_3.Image = System.Drawing.Image.FromFile("gbmp/Lock1_3.png")
 
-        picCoin1_1.Image = System.Drawing.Image.FromFile("gbmp\Coin1_1.png")
+        picCoin1_1.Image = System.Drawing.Image.FromFile("gbmp/Coin1_1.png")
 
-        picZayBon3.Image = System.Drawing.Image.FromFile("gbmp\ZayBon3.png")
+        picZayBon3.Image = System.Drawing.Image.FromFile("gbmp/ZayBon3.png")
 
-        picBon1.Image = System.Drawing.Image.FromFile("gbmp\ZBon1.png")
-        picBon2.Image = System.Drawing.Image.FromFile("gbmp\ZBon2.png")
-        picBon3.Image = System.Drawing.Image.FromFile("gbmp\ZBon3.png")
-        picBon4.Image = System.Drawing.Image.FromFile("gbmp\ZBon4.png")
-        picBon5.Image = System.Drawing.Image.FromFile("gbmp\ZBon5.png")
-        picBon6.Image = System.Drawing.Image.FromFile("gbmp\ZBon6.png")
-        picBon7.Image = System.Drawing.Image.FromFile("gbmp\ZBon7.png")
-        picBon8.Image = System.Drawing.Image.FromFile("gbmp\ZBon8.png")
-        picBon9.Image = System.Drawing.Image.FromFile("gbmp\ZBon9.png")
-        picBon10.Image = System.Drawing.Image.FromFile("gbmp\ZBon10.png")
+        picBon1.Image = System.Drawing.Image.FromFile("gbmp/ZBon1.png")
+        picBon2.Image = System.Drawing.Image.FromFile("gbmp/ZBon2.png")
+        picBon3.Image = System.Drawing.Image.FromFile("gbmp/ZBon3.png")
+        picBon4.Image = System.Drawing.Image.FromFile("gbmp/ZBon4.png")
+        picBon5.Image = System.Drawing.Image.FromFile("gbmp/ZBon5.png")
+        picBon6.Image = System.Drawing.Image.FromFile("gbmp/ZBon6.png")
+        picBon7.Image = System.Drawing.Image.FromFile("gbmp/ZBon7.png")
+        picBon8.Image = System.Drawing.Image.FromFile("gbmp/ZBon8.png")
+        picBon9.Image = System.Drawing.Image.FromFile("gbmp/ZBon9.png")
+        picBon10.Image = System.Drawing.Image.FromFile("gbmp/ZBon10.png")
 
-        picBee1.Image = System.Drawing.Image.FromFile("gbmp\Zak1y.png")
+        picBee1.Image = System.Drawing.Image.FromFile("gbmp/Zak1y.png")
 
-        picBee1t.Image = System.Drawing.Image.FromFile("gbmp\Tzak1y.png")
-        picBee2t.Image = System.Drawing.Image.FromFile("gbmp\Tzak2y.png")
+        picBee1t.Image = System.Drawing.Image.FromFile("gbmp/Tzak1y.png")
+        picBee2t.Image = System.Drawing.Image.FromFile("gbmp/Tzak2y.png")
 
-        picVall1.Image = System.Drawing.Image.FromFile("gbmp\Vall1.png")
-        picVal1.Image = System.Drawing.Image.FromFile("gbmp\Val1.png")
-        picVal2.Image = System.Drawing.Image.FromFile("gbmp\Val2.png")
-        picVal3.Image = System.Drawing.Image.FromFile("gbmp\Val3.png")
-        picVal4.Image = System.Drawing.Image.FromFile("gbmp\Val4.png")
-        picVal5.Image = System.Drawing.Image.FromFile("gbmp\Val5.png")
-        picVal6.Image = System.Drawing.Image.FromFile("gbmp\Val6.png")
-        picVal7.Image = System.Drawing.Image.FromFile("gbmp\Val7.png")
-        picVal8.Image = System.Drawing.Image.FromFile("gbmp\Val8.png")
-        picVal9.Image = System.Drawing.Image.FromFile("gbmp\Val9.png")
+        picVall1.Image = System.Drawing.Image.FromFile("gbmp/Vall1.png")
+        picVal1.Image = System.Drawing.Image.FromFile("gbmp/Val1.png")
+        picVal2.Image = System.Drawing.Image.FromFile("gbmp/Val2.png")
+        picVal3.Image = System.Drawing.Image.FromFile("gbmp/Val3.png")
+        picVal4.Image = System.Drawing.Image.FromFile("gbmp/Val4.png")
+        picVal5.Image = System.Drawing.Image.FromFile("gbmp/Val5.png")
+        picVal6.Image = System.Drawing.Image.FromFile("gbmp/Val6.png")
+        picVal7.Image = System.Drawing.Image.FromFile("gbmp/Val7.png")
+        picVal8.Image = System.Drawing.Image.FromFile("gbmp/Val8.png")
+        picVal9.Image = System.Drawing.Image.FromFile("gbmp/Val9.png")
 
-        picVal10.Image = System.Drawing.Image.FromFile("gbmp\Val10.png")
-        picVal11.Image = System.Drawing.Image.FromFile("gbmp\Val11.png")
-        picVal12.Image = System.Drawing.Image.FromFile("gbmp\Val12.png")
-        picVal13.Image = System.Drawing.Image.FromFile("gbmp\Val13.png")
-        picVal14.Image = System.Drawing.Image.FromFile("gbmp\Val14.png")
-        picVal15.Image = System.Drawing.Image.FromFile("gbmp\Val15.png")
-        picVal16.Image = System.Drawing.Image.FromFile("gbmp\Val16.png")
-        picVal17.Image = System.Drawing.Image.FromFile("gbmp\Val17.png")
-        picVal18.Image = System.Drawing.Image.FromFile("gbmp\Val18.png")
-        picVal19.Image = System.Drawing.Image.FromFile("gbmp\Val19.png")
-        picVal20.Image = System.Drawing.Image.FromFile("gbmp\Val20.png")
-        picVal21.Image = System.Drawing.Image.FromFile("gbmp\Val21.png")
-        picVal22.Image = System.Drawing.Image.FromFile("gbmp\Val22.png")
-        picVal23.Image = System.Drawing.Image.FromFile("gbmp\Val23.png")
-        picVal24.Image = System.Drawing.Image.FromFile("gbmp\Val24.png")
+        picVal10.Image = System.Drawing.Image.FromFile("gbmp/Val10.png")
+        picVal11.Image = System.Drawing.Image.FromFile("gbmp/Val11.png")
+        picVal12.Image = System.Drawing.Image.FromFile("gbmp/Val12.png")
+        picVal13.Image = System.Drawing.Image.FromFile("gbmp/Val13.png")
+        picVal14.Image = System.Drawing.Image.FromFile("gbmp/Val14.png")
+        picVal15.Image = System.Drawing.Image.FromFile("gbmp/Val15.png")
+        picVal16.Image = System.Drawing.Image.FromFile("gbmp/Val16.png")
+        picVal17.Image = System.Drawing.Image.FromFile("gbmp/Val17.png")
+        picVal18.Image = System.Drawing.Image.FromFile("gbmp/Val18.png")
+        picVal19.Image = System.Drawing.Image.FromFile("gbmp/Val19.png")
+        picVal20.Image = System.Drawing.Image.FromFile("gbmp/Val20.png")
+        picVal21.Image = System.Drawing.Image.FromFile("gbmp/Val21.png")
+        picVal22.Image = System.Drawing.Image.FromFile("gbmp/Val22.png")
+        picVal23.Image = System.Drawing.Image.FromFile("gbmp/Val23.png")
+        picVal24.Image = System.Drawing.Image.FromFile("gbmp/Val24.png")
 
-        picTray1_0.Image = System.Drawing.Image.FromFile("gbmp\Tray1_0.png")
-        picTray1_1.Image = System.Drawing.Image.FromFile("gbmp\Tray1_1.png")
-        picTray1_2.Image = System.Drawing.Image.FromFile("gbmp\Tray1_2.png")
-        picTray1_3.Image = System.Drawing.Image.FromFile("gbmp\Tray1_3.png")
-        picTray1_4.Image = System.Drawing.Image.FromFile("gbmp\Tray1_4.png")
+        picTray1_0.Image = System.Drawing.Image.FromFile("gbmp/Tray1_0.png")
+        picTray1_1.Image = System.Drawing.Image.FromFile("gbmp/Tray1_1.png")
+        picTray1_2.Image = System.Drawing.Image.FromFile("gbmp/Tray1_2.png")
+        picTray1_3.Image = System.Drawing.Image.FromFile("gbmp/Tray1_3.png")
+        picTray1_4.Image = System.Drawing.Image.FromFile("gbmp/Tray1_4.png")
 
-        picBoss1.Image = System.Drawing.Image.FromFile("gbmp\Bos1y.png")
-        picBoss2.Image = System.Drawing.Image.FromFile("gbmp\Bos2y.png")
-        picBoss3.Image = System.Drawing.Image.FromFile("gbmp\Bos3y.png")
-        picBoss4.Image = System.Drawing.Image.FromFile("gbmp\Bos4y.png")
-        picBoss5.Image = System.Drawing.Image.FromFile("gbmp\Bos5y.png")
+        picBoss1.Image = System.Drawing.Image.FromFile("gbmp/Bos1y.png")
+        picBoss2.Image = System.Drawing.Image.FromFile("gbmp/Bos2y.png")
+        picBoss3.Image = System.Drawing.Image.FromFile("gbmp/Bos3y.png")
+        picBoss4.Image = System.Drawing.Image.FromFile("gbmp/Bos4y.png")
+        picBoss5.Image = System.Drawing.Image.FromFile("gbmp/Bos5y.png")
 
         '*******************************************************************
 
@@ -164,7 +163,6 @@ Partial Friend Class Form1
 
         '***  AE   ドライブ、ディレクトリの設定
 
-        ChDrive(VB.Left(My.Application.Info.DirectoryPath, 2))
         ChDir(My.Application.Info.DirectoryPath)
 
         txtHiscore.Text = Hiscore
@@ -527,6 +525,8 @@ Partial Friend Class Form1
         Boss1.Boss_Val5_1_St = 0
 
         Boss1.Boss_Val5_2_St = 0
+
+        Boss1.Boss_Val7_St = 0
         '*******************************************************************
 
         Boss1.RaySetCount1 = 0

@@ -467,9 +467,7 @@ Partial Friend Class Form1
 #End Region
 
     Public Sub PlayWAV()
-        ' Sets the current drive and folder to the executable's folder so relative file paths
-        ' resolve there.
-        ChDrive(My.Application.Info.DirectoryPath)
+        ' Sets the current folder to the executable's folder so relative file paths resolve there.
         ChDir(My.Application.Info.DirectoryPath)
     End Sub
 End Class
