@@ -177,6 +177,47 @@ Partial Class Form1
 
     End Sub
 
+    ' The option menus set the flags that DisplayImage and the GAME START items read.
+    Private Sub YokoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YokoToolStripMenuItem.Click
+        Tate_On = 0
+    End Sub
+
+    Private Sub TateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TateToolStripMenuItem.Click
+        Tate_On = 1
+    End Sub
+
+    Private Sub ToolStripMenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem13.Click
+        P_2_1_ds = 1
+    End Sub
+
+    Private Sub DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DToolStripMenuItem.Click
+        P_2_1_ds = 0
+    End Sub
+
+    Private Sub ToolStripMenuItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem15.Click
+        Lock_On = 1
+    End Sub
+
+    Private Sub LockOnONToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LockOnONToolStripMenuItem.Click
+        Lock_On = 0
+    End Sub
+
+    Private Sub ToolStripMenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem17.Click
+        Score_On = 1
+    End Sub
+
+    Private Sub SCOREOFFToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SCOREOFFToolStripMenuItem.Click
+        Score_On = 0
+    End Sub
+
+    Private Sub ToolStripMenuItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem19.Click
+        Bgm_On = 1
+    End Sub
+
+    Private Sub BGMOffToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BGMOffToolStripMenuItem.Click
+        Bgm_On = 0
+    End Sub
+
     Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
 
         ' Show is modeless, so the game timers keep running while this dialog is open.
@@ -250,7 +291,7 @@ Partial Class Form1
 
     End Sub
 
-    Private Sub tmrMain2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmrMain2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMain2.Tick
         Dim v As Integer
         Dim f As Integer
         Dim g As Integer
@@ -676,7 +717,7 @@ Partial Class Form1
     ''' <summary>
     ''' This is the same reset, with tmrMain3 and bgm03.
     ''' </summary>
-    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
         Call InitFlyer()
 
 
@@ -698,7 +739,7 @@ Partial Class Form1
     ''' <summary>
     ''' This is the same reset, with tmrMain4 and bgm04.
     ''' </summary>
-    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
         Call InitFlyer()
 
         Call InitGame()
@@ -718,7 +759,7 @@ Partial Class Form1
     ''' <summary>
     ''' This is the same reset, with tmrMain5 and bgm05.
     ''' </summary>
-    Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
         Call InitFlyer()
 
         Call InitGame()

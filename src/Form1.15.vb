@@ -2,15 +2,18 @@ Partial Friend Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Tick of the stage drawn with background 4 and back3. It runs all eight Val36 fire moves and
-    ''' sets, and it uses bees 7 and 8 for the boss entrance.
+    ''' Tick of the stages drawn with background 4 and back3 (tmrMain4) and with background 5 and
+    ''' back4 (tmrMain5). It runs all eight Val36 fire moves and sets, and it uses bees 7 and 8 for
+    ''' the boss entrance.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMain4.Tick, tmrMain5.Tick
         ' Back_No must be set before DisplayImage on every tick, because both handlers share this
         ' field.
         Back_No = 4
+        If sender Is tmrMain5 Then Back_No = 5
         DisplayImage()
-        back3.Move(2)
+        If Back_No = 4 Then back3.Move(2)
+        If Back_No = 5 Then back4.Move(2)
         myjiki1.Move()
         '**************************－JikiRay－***************************'
         Put_FRaySet1()
@@ -273,7 +276,7 @@ Partial Friend Class Form1
     ''' Tick of the stage drawn with background 3 and back2. It runs only Val36 _1_1_1 and _1_2_1,
     ''' adds the Val36e pattern, and uses bees 5 and 6.
     ''' </summary>
-    Private Sub tmrMain3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmrMain3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMain3.Tick
         Back_No = 3
         DisplayImage()
         back2.Move(2)

@@ -121,10 +121,10 @@ Partial Friend Class Form1
                     System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, Bee1(1).X, Bee1(1).Y, 60, 60)
                 End If
                 If P_2_1_ds = 1 Then
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(1).X, Bee1(1).Y - Bee1(1).Scy_ct_1_1), New Size(60, 30 + Bee1(1).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(60, 30)), GraphicsUnit.Pixel)
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(1).X, Bee1(1).Y + 30), New Size(60, 30 + Bee1(1).Scy_ct_1_2)), New Rectangle(New Point(0, 30), New Size(60, 30)), GraphicsUnit.Pixel)
+                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(2).X, Bee1(2).Y - Bee1(2).Scy_ct_1_1), New Size(60, 30 + Bee1(2).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(60, 30)), GraphicsUnit.Pixel)
+                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(2).X, Bee1(2).Y + 30), New Size(60, 30 + Bee1(2).Scy_ct_1_2)), New Rectangle(New Point(0, 30), New Size(60, 30)), GraphicsUnit.Pixel)
                 Else
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, Bee1(1).X, Bee1(1).Y, 60, 60)
+                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, Bee1(2).X, Bee1(2).Y, 60, 60)
                 End If
 
                 ' The 300x240 sprites are offset by (−120, −90), so their center at (X + 30, Y +

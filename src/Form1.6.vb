@@ -9,7 +9,7 @@ Partial Friend Class Form1
 	
 	' 自機基本ショット
 	
-	Private Sub tmrMain1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) 
+	Private Sub tmrMain1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tmrMain1.Tick
 		Back_No =1
 		DisplayImage()
 		back0.Move(2)
