@@ -146,6 +146,103 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Job05_BeesEnterMoveFireAndCostALifeOnTouch()
+        Dim f = Open()
+        Try
+            ' Bee 0's wave opens at tick 300: it enters at the right edge, moves left and fires.
+            Timer_Renamed = 299
+            Tick(f.tmrMain1)
+            Assert.Equal(-1, Bee1(0).Active)
+            Assert.Equal(640 - Bee1(0).Xinc, Bee1(0).X)
+            Assert.Equal(-1, BeeVal1(0).Active)
+            Tick(f.tmrMain1)
+            Assert.Equal(640 - 2 * Bee1(0).Xinc, Bee1(0).X)
+
+            ' Bee 2 is drawn where it is.
+            Bee1(2).Active = -1
+            Bee1(2).X = 400
+            Bee1(2).Y = 240
+            Tick(f.tmrMain1)
+            Assert.Equal(Colour(f.picBee1), Pixel(f, 430, 270))
+
+            ' A bee, a bee's shot and a boss bullet touching the craft each cost a life.
+            f.mnu1st.PerformClick()
+            f.tmrMain1.Enabled = False
+            Bee1(1).Active = -1
+            Bee1(1).X = Flyer.X
+            Bee1(1).Y = Flyer.Y
+            Tick(f.tmrMain1)
+            Assert.Equal(99, Flyer.Life)
+            Bee1(1).Active = 0
+            Bee1(1).X = -500
+            BeeVal1(5).Active = -1
+            BeeVal1(5).X = Flyer.X + 20
+            BeeVal1(5).Y = Flyer.Y + 10
+            Tick(f.tmrMain1)
+            Assert.Equal(98, Flyer.Life)
+            BeeVal1(5).Active = 0
+            BeeVal1(5).X = -500
+            Boss1_Val1(0).Active = -1
+            Boss1_Val1(0).X = Flyer.X + 10
+            Boss1_Val1(0).Y = Flyer.Y + 10
+            Tick(f.tmrMain1)
+            Assert.Equal(97, Flyer.Life)
+            Assert.Equal("97", f.txtLife.Text)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Job06_TheBossEntersAttacksBurstsIsParkedAndTheStageStartsOver()
+        Dim f = Open()
+        Try
+            Timer_Renamed = 1219
+            Tick(f.tmrMain1, 2)
+            Assert.Equal(634, Boss1.X)
+
+            ' Ten hits take its life to 2390, and the attacks begin.
+            Boss1.BossLife = 2390
+            Tick(f.tmrMain1, 10)
+            Assert.Equal(10, Boss1.BossShot)
+            Assert.Equal(-1, BossRay1(10).Active)
+            Assert.Equal(-1, BossRay2(10).Active)
+            Assert.NotEqual(0, Boss1_Val3(0).Active)
+            ' Held in its place at (280, 0), as it hovers once it has entered.
+            Boss1.Mt = 60
+            Boss1.BossShot = 299
+            Tick(f.tmrMain1)
+            Assert.Equal(1, f.Boss1_Val36_1_1_1_active(1))
+            Assert.Equal(1, f.Boss1_Val36_1_2_1_active(1))
+            Boss1.BossShot = 999
+            Boss1.Boss_Val7_St = 9
+            Tick(f.tmrMain1)
+            Assert.Equal(-1, Boss1_Val7(6).Active)
+
+            ' It bursts while its life is 20 or less, and at 0 it is parked.
+            Boss1.BossLife = 20
+            Tick(f.tmrMain1)
+            Assert.Equal(-1, Boss1_Bon(0).Active)
+            Boss1.BossLife = 0
+            Tick(f.tmrMain1)
+            Assert.Equal({0, 700, 1000}, {Boss1.Active, Boss1.X, Boss1.Y})
+
+            ' From tick 3101 it slides off while the ranking shows, and at 3201 the stage starts over.
+            Timer_Renamed = 3100
+            Tick(f.tmrMain1)
+            Assert.Equal(690, Boss1.X)
+            Tick(f.tmrMain1)
+            Assert.True(f.lblScoreRanking.Visible)
+            Timer_Renamed = 3200
+            Tick(f.tmrMain1)
+            Assert.Equal(0, Timer_Renamed)
+            Assert.Equal({-1, 640, 2400}, {Boss1.Active, Boss1.X, Boss1.BossLife})
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Job07_ScreenYokoAndTateSizeTheWindowAndTurnTheFrame()
         Dim f = Open()
         Try
@@ -250,6 +347,43 @@ Public Class JobTests
         Finally
             f.Close()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Job12_AboutGraphicAndDotEOpenBesideTheGameAndCloseAgain()
+        Dim f = Open()
+        Try
+            f.ToolStripMenuItem2.PerformClick()
+            f.GRAPHICToolStripMenuItem.PerformClick()
+            f.DOTEToolStripMenuItem.PerformClick()
+            Dim d1 = Application.OpenForms.OfType(Of Dialog1)().Single()
+            Dim d2 = Application.OpenForms.OfType(Of Dialog2)().Single()
+            Dim d3 = Application.OpenForms.OfType(Of Dialog3)().Single()
+            Assert.Equal({"About Box 1", "GRAPHIC", "DOT E"}, {d1.Text, d2.Text, d3.Text})
+            Assert.Equal("Project1", d1.lblTitle.Text)
+            Assert.Equal("Version " & GetType(Form1).Assembly.GetName().Version.ToString(), d1.lblVersion.Text)
+            ' Modeless: the game stays usable beside them.
+            Assert.True(f.Visible And f.Enabled And d1.Visible And d2.Visible And d3.Visible)
+            d1.OK_Button.PerformClick()
+            d2.OK_Button.PerformClick()
+            d3.OK_Button.PerformClick()
+            Assert.True(d1.IsDisposed And d2.IsDisposed And d3.IsDisposed)
+            f.ToolStripMenuItem2.PerformClick()
+            Assert.Single(Application.OpenForms.OfType(Of Dialog1)())
+            Application.OpenForms.OfType(Of Dialog1)().Single().Close()
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Job13_ExitStopsEveryTimerAndClosesTheWindow()
+        Dim f = Open()
+        f.mnu2st.PerformClick()
+        Assert.True(f.tmrMain2.Enabled)
+        f.mnuExit.PerformClick()
+        Assert.False(f.tmrMain1.Enabled Or f.tmrMain2.Enabled Or f.tmrMain3.Enabled Or f.tmrMain4.Enabled Or f.tmrMain5.Enabled)
+        Assert.True(f.IsDisposed)
     End Sub
 
 End Class
