@@ -355,54 +355,41 @@ Partial Friend Class Form1
         PutBoss1Val36_1_1_1(Boss1_Val36_1_1_1_cnt)
     End Sub
     Sub SetBoss1Val36_1_1_2()
-        Boss1_Val36_1_1_2_cnt += 1
-        If Boss1_Val36_1_1_2_cnt > 36 Then Boss1_Val36_1_1_2_cnt = 0
-        PutBoss1Val36(Boss1_Val36_1_1_2_cnt, Boss1_Val36_1_1_2_x, Boss1_Val36_1_1_2_y, Boss1_Val36_1_1_2_dx, Boss1_Val36_1_1_2_dy, Boss1_Val36_1_1_2_active, 192, 222)
+        SetBoss1Val36(Boss1_Val36_1_1_2_cnt, Boss1_Val36_1_1_2_x, Boss1_Val36_1_1_2_y, Boss1_Val36_1_1_2_dx, Boss1_Val36_1_1_2_dy, Boss1_Val36_1_1_2_active, 192, 222)
     End Sub
     Sub SetBoss1Val36_1_1_3()
-        Boss1_Val36_1_1_3_cnt += 1
-        If Boss1_Val36_1_1_3_cnt > 36 Then Boss1_Val36_1_1_3_cnt = 0
-        PutBoss1Val36(Boss1_Val36_1_1_3_cnt, Boss1_Val36_1_1_3_x, Boss1_Val36_1_1_3_y, Boss1_Val36_1_1_3_dx, Boss1_Val36_1_1_3_dy, Boss1_Val36_1_1_3_active, 142, 172)
+        SetBoss1Val36(Boss1_Val36_1_1_3_cnt, Boss1_Val36_1_1_3_x, Boss1_Val36_1_1_3_y, Boss1_Val36_1_1_3_dx, Boss1_Val36_1_1_3_dy, Boss1_Val36_1_1_3_active, 142, 172)
     End Sub
     Sub SetBoss1Val36_1_1_4()
-        Boss1_Val36_1_1_4_cnt += 1
-        If Boss1_Val36_1_1_4_cnt > 36 Then Boss1_Val36_1_1_4_cnt = 0
-        PutBoss1Val36(Boss1_Val36_1_1_4_cnt, Boss1_Val36_1_1_4_x, Boss1_Val36_1_1_4_y, Boss1_Val36_1_1_4_dx, Boss1_Val36_1_1_4_dy, Boss1_Val36_1_1_4_active, 242, 172)
+        SetBoss1Val36(Boss1_Val36_1_1_4_cnt, Boss1_Val36_1_1_4_x, Boss1_Val36_1_1_4_y, Boss1_Val36_1_1_4_dx, Boss1_Val36_1_1_4_dy, Boss1_Val36_1_1_4_active, 242, 172)
     End Sub
     Sub SetBoss1Val36_1_2_1()
-        Boss1_Val36_1_2_1_cnt += 1
-        If Boss1_Val36_1_2_1_cnt > 36 Then Boss1_Val36_1_2_1_cnt = 0
-        PutBoss1Val36(Boss1_Val36_1_2_1_cnt, Boss1_Val36_1_2_1_x, Boss1_Val36_1_2_1_y, Boss1_Val36_1_2_1_dx, Boss1_Val36_1_2_1_dy, Boss1_Val36_1_2_1_active, 192, 122)
+        SetBoss1Val36(Boss1_Val36_1_2_1_cnt, Boss1_Val36_1_2_1_x, Boss1_Val36_1_2_1_y, Boss1_Val36_1_2_1_dx, Boss1_Val36_1_2_1_dy, Boss1_Val36_1_2_1_active, 192, 122)
     End Sub
     Sub SetBoss1Val36_1_2_2()
-        Boss1_Val36_1_2_2_cnt += 1
-        If Boss1_Val36_1_2_2_cnt > 36 Then Boss1_Val36_1_2_2_cnt = 0
-        PutBoss1Val36(Boss1_Val36_1_2_2_cnt, Boss1_Val36_1_2_2_x, Boss1_Val36_1_2_2_y, Boss1_Val36_1_2_2_dx, Boss1_Val36_1_2_2_dy, Boss1_Val36_1_2_2_active, 192, 222)
+        SetBoss1Val36(Boss1_Val36_1_2_2_cnt, Boss1_Val36_1_2_2_x, Boss1_Val36_1_2_2_y, Boss1_Val36_1_2_2_dx, Boss1_Val36_1_2_2_dy, Boss1_Val36_1_2_2_active, 192, 222)
     End Sub
     Sub SetBoss1Val36_1_2_3()
-        Boss1_Val36_1_2_3_cnt += 1
-        If Boss1_Val36_1_2_3_cnt > 36 Then Boss1_Val36_1_2_3_cnt = 0
-        PutBoss1Val36(Boss1_Val36_1_2_3_cnt, Boss1_Val36_1_2_3_x, Boss1_Val36_1_2_3_y, Boss1_Val36_1_2_3_dx, Boss1_Val36_1_2_3_dy, Boss1_Val36_1_2_3_active, 142, 172)
+        SetBoss1Val36(Boss1_Val36_1_2_3_cnt, Boss1_Val36_1_2_3_x, Boss1_Val36_1_2_3_y, Boss1_Val36_1_2_3_dx, Boss1_Val36_1_2_3_dy, Boss1_Val36_1_2_3_active, 142, 172)
     End Sub
     Sub SetBoss1Val36_1_2_4()
-        Boss1_Val36_1_2_4_cnt += 1
-        If Boss1_Val36_1_2_4_cnt > 36 Then Boss1_Val36_1_2_4_cnt = 0
-        PutBoss1Val36(Boss1_Val36_1_2_4_cnt, Boss1_Val36_1_2_4_x, Boss1_Val36_1_2_4_y, Boss1_Val36_1_2_4_dx, Boss1_Val36_1_2_4_dy, Boss1_Val36_1_2_4_active, 242, 172)
+        SetBoss1Val36(Boss1_Val36_1_2_4_cnt, Boss1_Val36_1_2_4_x, Boss1_Val36_1_2_4_y, Boss1_Val36_1_2_4_dx, Boss1_Val36_1_2_4_dy, Boss1_Val36_1_2_4_active, 242, 172)
     End Sub
     Sub SetBoss1Val36e_1_1()
-        Boss1_Val36e_1_1_cnt += 1
-        If Boss1_Val36e_1_1_cnt > 36 Then Boss1_Val36e_1_1_cnt = 0
-        PutBoss1Val36(Boss1_Val36e_1_1_cnt, Boss1_Val36e_1_1_x, Boss1_Val36e_1_1_y, Boss1_Val36e_1_1_dx, Boss1_Val36e_1_1_dy, Boss1_Val36e_1_1_active, 192, 172)
+        SetBoss1Val36(Boss1_Val36e_1_1_cnt, Boss1_Val36e_1_1_x, Boss1_Val36e_1_1_y, Boss1_Val36e_1_1_dx, Boss1_Val36e_1_1_dy, Boss1_Val36e_1_1_active, 192, 172)
     End Sub
 
-    ' Puts slot Kazu of one group at (Boss1.X + ox, Boss1.Y + oy), as PutBoss1Val36_1_1_1 does.
-    Private Sub PutBoss1Val36(ByVal Kazu As Integer, ByVal x() As Integer, ByVal y() As Integer, ByVal dx() As Integer, ByVal dy() As Integer, ByVal active() As Integer, ByVal ox As Integer, ByVal oy As Integer)
-        If active(Kazu) = 0 Then
-            x(Kazu) = Boss1.X + ox
-            y(Kazu) = Boss1.Y + oy
-            dx(Kazu) = 16
-            dy(Kazu) = 16
-            active(Kazu) = 1
+    ' Counts one group's cnt on as SetBoss1Val36_1_1_1 does and puts the slot it names at
+    ' (Boss1.X + ox, Boss1.Y + oy), as PutBoss1Val36_1_1_1 does.
+    Private Sub SetBoss1Val36(ByRef cnt As Integer, ByVal x() As Integer, ByVal y() As Integer, ByVal dx() As Integer, ByVal dy() As Integer, ByVal active() As Integer, ByVal ox As Integer, ByVal oy As Integer)
+        cnt += 1
+        If cnt > 36 Then cnt = 0
+        If active(cnt) = 0 Then
+            x(cnt) = Boss1.X + ox
+            y(cnt) = Boss1.Y + oy
+            dx(cnt) = 16
+            dy(cnt) = 16
+            active(cnt) = 1
         End If
     End Sub
 

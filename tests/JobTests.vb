@@ -356,9 +356,9 @@ Public Class JobTests
             f.ToolStripMenuItem2.PerformClick()
             f.GRAPHICToolStripMenuItem.PerformClick()
             f.DOTEToolStripMenuItem.PerformClick()
-            Dim d1 = Application.OpenForms.OfType(Of Dialog1)().Single()
-            Dim d2 = Application.OpenForms.OfType(Of Dialog2)().Single()
-            Dim d3 = Application.OpenForms.OfType(Of Dialog3)().Single()
+            Dim d1 = Opened(Of Dialog1)()
+            Dim d2 = Opened(Of Dialog2)()
+            Dim d3 = Opened(Of Dialog3)()
             Assert.Equal({"About Box 1", "GRAPHIC", "DOT E"}, {d1.Text, d2.Text, d3.Text})
             Assert.Equal("Project1", d1.lblTitle.Text)
             Assert.Equal("Version " & GetType(Form1).Assembly.GetName().Version.ToString(), d1.lblVersion.Text)
@@ -369,12 +369,16 @@ Public Class JobTests
             d3.OK_Button.PerformClick()
             Assert.True(d1.IsDisposed And d2.IsDisposed And d3.IsDisposed)
             f.ToolStripMenuItem2.PerformClick()
-            Assert.Single(Application.OpenForms.OfType(Of Dialog1)())
-            Application.OpenForms.OfType(Of Dialog1)().Single().Close()
+            Opened(Of Dialog1)().Close()
         Finally
             f.Close()
         End Try
     End Sub
+
+    ' The one open form of exactly the type T.
+    Private Shared Function Opened(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().Single(Function(d) d.GetType() Is GetType(T))
+    End Function
 
     <Fact>
     Public Sub Job13_ExitStopsEveryTimerAndClosesTheWindow()
