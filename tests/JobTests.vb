@@ -1,5 +1,3 @@
-Imports System.Windows.Forms
-
 ''' <summary>
 ''' One test for each job in shared/JOBS.md, run through Form1 as the program joins it.
 ''' </summary>

@@ -1,5 +1,3 @@
-Imports System.Windows.Forms
-
 ''' <summary>
 ''' The rules the jobs rest on: hit boxes, wave windows and start places, the boss's thresholds,
 ''' the ranking window, the field's edges, the turned keys, the layer rays, the backgrounds and
