@@ -76,15 +76,17 @@ Partial Friend Class Form1
                 BeeVal1(f).Active = 0
             Else
             End If
-            If BeeVal1(f).Y > 0 Then
+            If BeeVal1(f).Active <> 0 And BeeVal1(f).Y > 0 Then
                 'Столкновение
                 If Flyer.Active Or Flyer.BonBon = 0 Then
-                    ' A hit needs the shot offset from the flyer to be 4-30 px on both axes.
+                    ' A hit needs the shot offset from the flyer to be 4-30 px on both axes, and
+                    ' it spends the shot.
                     If 4 <= (BeeVal1(f).X - Flyer.X) And (BeeVal1(f).X - Flyer.X) <= 30 Then
                         If 4 <= (BeeVal1(f).Y - Flyer.Y) And (BeeVal1(f).Y - Flyer.Y) <= 30 Then
                             BonBonFly()
                             Flyer.Life = Flyer.Life - 1
                             txtLife.Text = CStr(Flyer.Life)
+                            BeeVal1(f).Active = 0
                         End If
                     End If
                 End If

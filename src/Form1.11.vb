@@ -75,13 +75,13 @@ Partial Friend Class Form1
             'Attack Bee1
             Dim u As Integer
             For u = 0 To 29
-                ' Bees whose BonBon is not 0 are skipped, so a bee already knocked out scores no
-                ' more points.
-                If Bee1(u).Active And Bee1(u).BonBon = 0 Then
+                ' Only a live ray hits, and bees whose BonBon is not 0 are skipped, so a bee
+                ' already knocked out scores no more points.
+                If BossRay4(i).Active And Bee1(u).Active And Bee1(u).BonBon = 0 Then
                     ' A bee counts as hit when its offset from the ray lies from -56 to 4 on both
                     ' axes.
-                    If -56 <= Bee1(u).X - BossRay2(i).X And Bee1(u).X - BossRay2(i).X <= 4 Then
-                        If -56 <= Bee1(u).Y - BossRay2(i).Y And Bee1(u).Y - BossRay2(i).Y <= 4 Then
+                    If -56 <= Bee1(u).X - BossRay4(i).X And Bee1(u).X - BossRay4(i).X <= 4 Then
+                        If -56 <= Bee1(u).Y - BossRay4(i).Y And Bee1(u).Y - BossRay4(i).Y <= 4 Then
                             BonBonBee1(u)
                             Flyer.Score += 1
                             ' The score box is refreshed on every hit.
@@ -189,7 +189,7 @@ Partial Friend Class Form1
 
     ' As Move_BossRay4 to 6: a ray turns by fast while it is level with or past the set's X + 30
     ' and by slow behind it, retires off the left edge and, with edges, off the top or bottom
-    ' while X is 304 or less, and explodes a bee it touches for a point.
+    ' while X is 304 or less, and while live explodes a bee it touches for a point.
     Private Sub Move_BossRay(ByVal r() As RayStructure, ByRef s As RaySetStructure, ByVal fast As Single, ByVal slow As Single, ByVal edges As Boolean)
         Dim i, u As Integer
         For i = 0 To 30
@@ -209,7 +209,7 @@ Partial Friend Class Form1
             End If
 
             For u = 0 To 29
-                If Bee1(u).Active And Bee1(u).BonBon = 0 Then
+                If r(i).Active And Bee1(u).Active And Bee1(u).BonBon = 0 Then
                     If -56 <= Bee1(u).X - r(i).X And Bee1(u).X - r(i).X <= 4 Then
                         If -56 <= Bee1(u).Y - r(i).Y And Bee1(u).Y - r(i).Y <= 4 Then
                             BonBonBee1(u)
@@ -322,9 +322,9 @@ Partial Friend Class Form1
             'Attack Bee1
             Dim u As Integer
             For u = 0 To 29
-                If Bee1(u).Active And Bee1(u).BonBon = 0 Then
-                    If -56 <= Bee1(u).X - BossRay1(i).X And Bee1(u).X - BossRay1(i).X <= 4 Then
-                        If -56 <= Bee1(u).Y - BossRay1(i).Y And Bee1(u).Y - BossRay1(i).Y <= 4 Then
+                If BossRay5(i).Active And Bee1(u).Active And Bee1(u).BonBon = 0 Then
+                    If -56 <= Bee1(u).X - BossRay5(i).X And Bee1(u).X - BossRay5(i).X <= 4 Then
+                        If -56 <= Bee1(u).Y - BossRay5(i).Y And Bee1(u).Y - BossRay5(i).Y <= 4 Then
                             BonBonBee1(u)
                             Flyer.Score += 1
                             txtScore.Text = Flyer.Score
@@ -425,9 +425,9 @@ Partial Friend Class Form1
             'Attack Bee1
             Dim u As Integer
             For u = 0 To 29
-                If Bee1(u).Active And Bee1(u).BonBon = 0 Then
-                    If -56 <= Bee1(u).X - BossRay2(i).X And Bee1(u).X - BossRay2(i).X <= 4 Then
-                        If -56 <= Bee1(u).Y - BossRay2(i).Y And Bee1(u).Y - BossRay2(i).Y <= 4 Then
+                If BossRay6(i).Active And Bee1(u).Active And Bee1(u).BonBon = 0 Then
+                    If -56 <= Bee1(u).X - BossRay6(i).X And Bee1(u).X - BossRay6(i).X <= 4 Then
+                        If -56 <= Bee1(u).Y - BossRay6(i).Y And Bee1(u).Y - BossRay6(i).Y <= 4 Then
                             BonBonBee1(u)
                             Flyer.Score += 1
                             txtScore.Text = Flyer.Score

@@ -108,69 +108,82 @@ Partial Friend Class Form1
                 ' half grows upward by Scy_ct_1_1 and the bottom half grows downward by
                 ' Scy_ct_1_2. With Scy_ct_1_1 = 4, the top half is drawn at Y − 4 with a height of
                 ' 34.
-                If P_2_1_ds = 1 Then
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(0).X, Bee1(0).Y - Bee1(0).Scy_ct_1_1), New Size(60, 30 + Bee1(0).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(60, 30)), GraphicsUnit.Pixel)
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(0).X, Bee1(0).Y + 30), New Size(60, 30 + Bee1(0).Scy_ct_1_2)), New Rectangle(New Point(0, 30), New Size(60, 30)), GraphicsUnit.Pixel)
-                Else
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, Bee1(0).X, Bee1(0).Y, 60, 60)
-                End If
-                If P_2_1_ds = 1 Then
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(1).X, Bee1(1).Y - Bee1(1).Scy_ct_1_1), New Size(60, 30 + Bee1(1).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(60, 30)), GraphicsUnit.Pixel)
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(1).X, Bee1(1).Y + 30), New Size(60, 30 + Bee1(1).Scy_ct_1_2)), New Rectangle(New Point(0, 30), New Size(60, 30)), GraphicsUnit.Pixel)
-                Else
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, Bee1(1).X, Bee1(1).Y, 60, 60)
-                End If
-                If P_2_1_ds = 1 Then
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(2).X, Bee1(2).Y - Bee1(2).Scy_ct_1_1), New Size(60, 30 + Bee1(2).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(60, 30)), GraphicsUnit.Pixel)
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(2).X, Bee1(2).Y + 30), New Size(60, 30 + Bee1(2).Scy_ct_1_2)), New Rectangle(New Point(0, 30), New Size(60, 30)), GraphicsUnit.Pixel)
-                Else
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, Bee1(2).X, Bee1(2).Y, 60, 60)
-                End If
+                ' Slots 0 to 8 each have their own sprite and are drawn on their own pass, so each
+                ' is drawn once a frame and never over its explosion.
+                Select Case u1
+                    Case 0
+                        If P_2_1_ds = 1 Then
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(0).X, Bee1(0).Y - Bee1(0).Scy_ct_1_1), New Size(60, 30 + Bee1(0).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(60, 30)), GraphicsUnit.Pixel)
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(0).X, Bee1(0).Y + 30), New Size(60, 30 + Bee1(0).Scy_ct_1_2)), New Rectangle(New Point(0, 30), New Size(60, 30)), GraphicsUnit.Pixel)
+                        Else
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, Bee1(0).X, Bee1(0).Y, 60, 60)
+                        End If
+                    Case 1
+                        If P_2_1_ds = 1 Then
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(1).X, Bee1(1).Y - Bee1(1).Scy_ct_1_1), New Size(60, 30 + Bee1(1).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(60, 30)), GraphicsUnit.Pixel)
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(1).X, Bee1(1).Y + 30), New Size(60, 30 + Bee1(1).Scy_ct_1_2)), New Rectangle(New Point(0, 30), New Size(60, 30)), GraphicsUnit.Pixel)
+                        Else
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, Bee1(1).X, Bee1(1).Y, 60, 60)
+                        End If
+                    Case 2
+                        If P_2_1_ds = 1 Then
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(2).X, Bee1(2).Y - Bee1(2).Scy_ct_1_1), New Size(60, 30 + Bee1(2).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(60, 30)), GraphicsUnit.Pixel)
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, New Rectangle(New Point(Bee1(2).X, Bee1(2).Y + 30), New Size(60, 30 + Bee1(2).Scy_ct_1_2)), New Rectangle(New Point(0, 30), New Size(60, 30)), GraphicsUnit.Pixel)
+                        Else
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1.Image, Bee1(2).X, Bee1(2).Y, 60, 60)
+                        End If
 
-                ' The 300x240 sprites are offset by (−120, −90), so their center at (X + 30, Y +
-                ' 30) matches the center of a 60x60 sprite at the same X and Y. The split halves
-                ' here are 120 pixels high.
-                If P_2_1_ds = 1 Then
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, New Rectangle(New Point(Bee1(3).X - 120, Bee1(3).Y - 90 - Bee1(3).Scy_ct_1_1), New Size(300, 120 + Bee1(3).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(300, 120)), GraphicsUnit.Pixel)
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, New Rectangle(New Point(Bee1(3).X - 120, Bee1(3).Y - 90 + 120), New Size(300, 120 + Bee1(3).Scy_ct_1_2)), New Rectangle(New Point(0, 120), New Size(300, 120)), GraphicsUnit.Pixel)
-                Else
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, Bee1(3).X - 120, Bee1(3).Y - 90, 300, 240)
-                End If
+                    Case 3
+                        ' The 300x240 sprites are offset by (−120, −90), so their center at (X + 30, Y +
+                        ' 30) matches the center of a 60x60 sprite at the same X and Y. The split halves
+                        ' here are 120 pixels high.
+                        If P_2_1_ds = 1 Then
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, New Rectangle(New Point(Bee1(3).X - 120, Bee1(3).Y - 90 - Bee1(3).Scy_ct_1_1), New Size(300, 120 + Bee1(3).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(300, 120)), GraphicsUnit.Pixel)
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, New Rectangle(New Point(Bee1(3).X - 120, Bee1(3).Y - 90 + 120), New Size(300, 120 + Bee1(3).Scy_ct_1_2)), New Rectangle(New Point(0, 120), New Size(300, 120)), GraphicsUnit.Pixel)
+                        Else
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, Bee1(3).X - 120, Bee1(3).Y - 90, 300, 240)
+                        End If
 
-                If P_2_1_ds = 1 Then
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, New Rectangle(New Point(Bee1(4).X - 120, Bee1(4).Y - 90 - Bee1(4).Scy_ct_1_1), New Size(300, 120 + Bee1(4).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(300, 120)), GraphicsUnit.Pixel)
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, New Rectangle(New Point(Bee1(4).X - 120, Bee1(4).Y - 90 + 120), New Size(300, 120 + Bee1(4).Scy_ct_1_2)), New Rectangle(New Point(0, 120), New Size(300, 120)), GraphicsUnit.Pixel)
-                Else
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, Bee1(4).X - 120, Bee1(4).Y - 90, 300, 240)
-                End If
+                    Case 4
+                        If P_2_1_ds = 1 Then
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, New Rectangle(New Point(Bee1(4).X - 120, Bee1(4).Y - 90 - Bee1(4).Scy_ct_1_1), New Size(300, 120 + Bee1(4).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(300, 120)), GraphicsUnit.Pixel)
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, New Rectangle(New Point(Bee1(4).X - 120, Bee1(4).Y - 90 + 120), New Size(300, 120 + Bee1(4).Scy_ct_1_2)), New Rectangle(New Point(0, 120), New Size(300, 120)), GraphicsUnit.Pixel)
+                        Else
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, Bee1(4).X - 120, Bee1(4).Y - 90, 300, 240)
+                        End If
 
-                If P_2_1_ds = 1 Then
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, New Rectangle(New Point(Bee1(5).X - 120, Bee1(5).Y - 90 - Bee1(5).Scy_ct_1_1), New Size(300, 120 + Bee1(5).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(300, 120)), GraphicsUnit.Pixel)
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, New Rectangle(New Point(Bee1(5).X - 120, Bee1(5).Y - 90 + 120), New Size(300, 120 + Bee1(5).Scy_ct_1_2)), New Rectangle(New Point(0, 120), New Size(300, 120)), GraphicsUnit.Pixel)
-                Else
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, Bee1(5).X - 120, Bee1(5).Y - 90, 300, 240)
-                End If
+                    Case 5
+                        If P_2_1_ds = 1 Then
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, New Rectangle(New Point(Bee1(5).X - 120, Bee1(5).Y - 90 - Bee1(5).Scy_ct_1_1), New Size(300, 120 + Bee1(5).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(300, 120)), GraphicsUnit.Pixel)
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, New Rectangle(New Point(Bee1(5).X - 120, Bee1(5).Y - 90 + 120), New Size(300, 120 + Bee1(5).Scy_ct_1_2)), New Rectangle(New Point(0, 120), New Size(300, 120)), GraphicsUnit.Pixel)
+                        Else
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, Bee1(5).X - 120, Bee1(5).Y - 90, 300, 240)
+                        End If
 
 
-                If P_2_1_ds = 1 Then
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, New Rectangle(New Point(Bee1(6).X - 120, Bee1(6).Y - 90 - Bee1(6).Scy_ct_1_1), New Size(300, 120 + Bee1(6).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(300, 120)), GraphicsUnit.Pixel)
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, New Rectangle(New Point(Bee1(6).X - 120, Bee1(6).Y - 90 + 120), New Size(300, 120 + Bee1(6).Scy_ct_1_2)), New Rectangle(New Point(0, 120), New Size(300, 120)), GraphicsUnit.Pixel)
-                Else
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, Bee1(6).X - 120, Bee1(6).Y - 90, 300, 240)
-                End If
+                    Case 6
+                        If P_2_1_ds = 1 Then
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, New Rectangle(New Point(Bee1(6).X - 120, Bee1(6).Y - 90 - Bee1(6).Scy_ct_1_1), New Size(300, 120 + Bee1(6).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(300, 120)), GraphicsUnit.Pixel)
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, New Rectangle(New Point(Bee1(6).X - 120, Bee1(6).Y - 90 + 120), New Size(300, 120 + Bee1(6).Scy_ct_1_2)), New Rectangle(New Point(0, 120), New Size(300, 120)), GraphicsUnit.Pixel)
+                        Else
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee1t.Image, Bee1(6).X - 120, Bee1(6).Y - 90, 300, 240)
+                        End If
 
-                If P_2_1_ds = 1 Then
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, New Rectangle(New Point(Bee1(7).X - 120, Bee1(7).Y - 90 - Bee1(7).Scy_ct_1_1), New Size(300, 120 + Bee1(7).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(300, 120)), GraphicsUnit.Pixel)
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, New Rectangle(New Point(Bee1(7).X - 120, Bee1(7).Y - 90 + 120), New Size(300, 120 + Bee1(7).Scy_ct_1_2)), New Rectangle(New Point(0, 120), New Size(300, 120)), GraphicsUnit.Pixel)
-                Else
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, Bee1(7).X - 120, Bee1(7).Y - 90, 300, 240)
-                End If
-                If P_2_1_ds = 1 Then
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, New Rectangle(New Point(Bee1(8).X - 120, Bee1(8).Y - 90 - Bee1(8).Scy_ct_1_1), New Size(300, 120 + Bee1(8).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(300, 120)), GraphicsUnit.Pixel)
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, New Rectangle(New Point(Bee1(8).X - 120, Bee1(8).Y - 90 + 120), New Size(300, 120 + Bee1(8).Scy_ct_1_2)), New Rectangle(New Point(0, 120), New Size(300, 120)), GraphicsUnit.Pixel)
-                Else
-                    System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, Bee1(8).X - 120, Bee1(8).Y - 90, 300, 240)
-                End If
+                    Case 7
+                        If P_2_1_ds = 1 Then
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, New Rectangle(New Point(Bee1(7).X - 120, Bee1(7).Y - 90 - Bee1(7).Scy_ct_1_1), New Size(300, 120 + Bee1(7).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(300, 120)), GraphicsUnit.Pixel)
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, New Rectangle(New Point(Bee1(7).X - 120, Bee1(7).Y - 90 + 120), New Size(300, 120 + Bee1(7).Scy_ct_1_2)), New Rectangle(New Point(0, 120), New Size(300, 120)), GraphicsUnit.Pixel)
+                        Else
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, Bee1(7).X - 120, Bee1(7).Y - 90, 300, 240)
+                        End If
+                    Case 8
+                        If P_2_1_ds = 1 Then
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, New Rectangle(New Point(Bee1(8).X - 120, Bee1(8).Y - 90 - Bee1(8).Scy_ct_1_1), New Size(300, 120 + Bee1(8).Scy_ct_1_1)), New Rectangle(New Point(0, 0), New Size(300, 120)), GraphicsUnit.Pixel)
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, New Rectangle(New Point(Bee1(8).X - 120, Bee1(8).Y - 90 + 120), New Size(300, 120 + Bee1(8).Scy_ct_1_2)), New Rectangle(New Point(0, 120), New Size(300, 120)), GraphicsUnit.Pixel)
+                        Else
+                            System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picBee2t.Image, Bee1(8).X - 120, Bee1(8).Y - 90, 300, 240)
+                        End If
+                End Select
 
                 ' Slots 9 to 29 are drawn by the loop index, and only on passes where that slot is
                 ' not exploding.
@@ -792,6 +805,7 @@ Partial Friend Class Form1
                     System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picLock1_1.Image, Bee1(u10).X - 30, Bee1(u10).Y - 30, 120, 120)
                     Dim myPen As New Pen(Color.Yellow, 2)
                     System.Drawing.Graphics.FromImage(myBitmap).DrawLine(myPen, myjiki1.Px + 25, myjiki1.Py + 25, Bee1(u10).X + 30, Bee1(u10).Y + 30)
+                    myPen.Dispose()
                 End If
             Next
             If Boss1.X >= myjiki1.Px + 50 And Boss1.X <= myjiki1.Px + 450 - 360 + 30 And Boss1.Y >= myjiki1.Py - 125 - 30 - 60 And Boss1.Y <= myjiki1.Py + 240 + 30 - 360 Then
@@ -805,6 +819,7 @@ Partial Friend Class Form1
                 System.Drawing.Graphics.FromImage(myBitmap).DrawLine(myPen1, Flyer_op(1).X + 25, Flyer_op(1).Y + 25, Boss1.X + 180, Boss1.Y + 180)
                 System.Drawing.Graphics.FromImage(myBitmap).DrawLine(myPen1, Flyer_op(2).X + 25, Flyer_op(2).Y + 25, Boss1.X + 180, Boss1.Y + 180)
                 System.Drawing.Graphics.FromImage(myBitmap).DrawLine(myPen1, Flyer_op(3).X + 25, Flyer_op(3).Y + 25, Boss1.X + 180, Boss1.Y + 180)
+                myPen1.Dispose()
             End If
             ' This overlay is drawn every frame that Lock_On = 1, whether or not anything is in
             ' range.
@@ -899,7 +914,8 @@ Partial Friend Class Form1
         End If
 
         ' Landscape mode uses a 640x360 picture in a 644x412 form. For a Tate_On value other than
-        ' 0 or 1, the new bitmap is never shown.
+        ' 0 or 1, the new bitmap is never shown. The frame it replaces is released.
+        Dim lastFrame As Image = Me.picGame.Image
         If Tate_On = 0 Then
             Me.Size = New System.Drawing.Size(644, 412)
             Me.picGame.Image = myBitmap
@@ -913,11 +929,12 @@ Partial Friend Class Form1
             ' becomes 360x640, which fits the picture size set just above.
             Me.picGame.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
         End If
+        If Me.picGame.Image IsNot lastFrame Then lastFrame.Dispose()
 
         ' Movement is applied after the frame is drawn, so a key press shows up in the next frame.
         ' With M1 and M2 both at 1, the −8 and +8 cancel and Yinc stays 0.
         If M1 = 1 Then
-            myjiki1.Scy_ct_1_1 -= 1
+            myjiki1.Scy_ct_1_1 += 1
 
             Flyer.Yinc = Flyer.Yinc - 8
             Lun = 0

@@ -91,14 +91,14 @@ Partial Class Form1
                 FlyerRay1(i).DR2 = FlyerRay1(i).DR2 + 0.10466667F
             End If
 
-            ' A ray is switched off once X reaches 660, the right edge. The turn update and the
-            ' hit test below still run for it.
+            ' A ray is switched off once X reaches 660, the right edge. The turn update below
+            ' still runs for it; the hit test runs only for a live ray.
             If FlyerRay1(i).X >= 660 Then
                 FlyerRay1(i).Active = 0
             End If
 
             For j = 0 To 29
-                If Bee1(j).Active And (Bee1(j).BonBon = 0) Then
+                If FlyerRay1(i).Active And Bee1(j).Active And (Bee1(j).BonBon = 0) Then
                     ' The hit box keeps ray X within bee X - 4 to bee X + 56, and the same for Y,
                     ' a 61 by 61 pixel square. A bee counts only while it is active and its BonBon
                     ' is 0.
@@ -203,7 +203,7 @@ Partial Class Form1
             If FlyerRay2(i).X >= 660 Then FlyerRay2(i).Active = 0
 
             For j = 0 To 29
-                If Bee1(j).Active And (Bee1(j).BonBon = 0) Then
+                If FlyerRay2(i).Active And Bee1(j).Active And (Bee1(j).BonBon = 0) Then
                     If -56 <= Bee1(j).X - FlyerRay2(i).X And _
                         Bee1(j).X - FlyerRay2(i).X <= 4 Then
                         If -56 <= Bee1(j).Y - FlyerRay2(i).Y And _
@@ -294,8 +294,7 @@ Partial Class Form1
                 FlyerRay3(i).Y = FlyerRay3(i).Y + CInt(FlyerRay3(i).AddCnt * Math.Sin(FlyerRay3(i).DR2))
             End If
 
-            ' The threshold is taken from FlyerRaySet1, not FlyerRaySet3.
-            If FlyerRay3(i).X > FlyerRaySet1.X + 30 Then
+            If FlyerRay3(i).X > FlyerRaySet3.X + 30 Then
                 FlyerRay3(i).DR2 += 0.004361111F
             Else
                 FlyerRay3(i).DR2 = FlyerRay3(i).DR2 + 0.10466667F
@@ -305,7 +304,7 @@ Partial Class Form1
                 FlyerRay3(i).Active = 0
             End If
             For j = 0 To 29
-                If Bee1(j).Active And (Bee1(j).BonBon = 0) Then
+                If FlyerRay3(i).Active And Bee1(j).Active And (Bee1(j).BonBon = 0) Then
                     If -56 <= Bee1(j).X - FlyerRay3(i).X And _
                         Bee1(j).X - FlyerRay3(i).X <= 4 Then
                         If -56 <= Bee1(j).Y - FlyerRay3(i).Y And _

@@ -133,10 +133,10 @@ Partial Friend Class Form1
                 FlyerRay4(i).X = FlyerRay4(i).X + CInt(FlyerRay4(i).AddCnt * Math.Cos(FlyerRay4(i).DR2))
                 FlyerRay4(i).Y = FlyerRay4(i).Y + CInt(FlyerRay4(i).AddCnt * Math.Sin(FlyerRay4(i).DR2))
             End If
-            ' Left of FlyerRaySet2.X + 30 the heading turns by 0.104666669 per tick, which is 24
+            ' Left of FlyerRaySet4.X + 30 the heading turns by 0.104666669 per tick, which is 24
             ' times the outer rate of 0.004361111. Thirty fast ticks turn it by about 3.14, half a
             ' circle. Ray 4 subtracts, so Sin goes positive and the arc bends toward larger Y.
-            If FlyerRay4(i).X > FlyerRaySet2.X + 30 Then
+            If FlyerRay4(i).X > FlyerRaySet4.X + 30 Then
                 FlyerRay4(i).DR2 -= 0.004361111F
             Else
                 FlyerRay4(i).DR2 = FlyerRay4(i).DR2 - 0.104666669F
@@ -145,9 +145,9 @@ Partial Friend Class Form1
             ' cleared once X reaches 660.
             If FlyerRay4(i).X >= 660 Then FlyerRay4(i).Active = 0
             For k As Integer = 0 To 29
-                ' And does not short-circuit, so BonBon is read even for an inactive bee. Only
-                ' bees with BonBon = 0 can score.
-                If (Bee1(k).Active And Bee1(k).BonBon = 0) Then
+                ' And does not short-circuit, so BonBon is read even for an inactive bee. Only a
+                ' live ray hits, and only bees with BonBon = 0 can score.
+                If (FlyerRay4(i).Active And Bee1(k).Active And Bee1(k).BonBon = 0) Then
                     ' The hit box requires bee X minus ray X to be within -56 to 4, and the same
                     ' for Y. For example, a bee at X = 100 is hit by a ray whose X is from 96 to
                     ' 156.
@@ -295,8 +295,8 @@ Partial Friend Class Form1
                 FlyerRay5(i).Y = FlyerRay5(i).Y + CInt(FlyerRay5(i).AddCnt * Math.Sin(FlyerRay5(i).DR2))
             End If
             ' This mirrors ray 4. DR2 grows here, so Sin goes negative and the arc bends toward
-            ' smaller Y. The threshold comes from FlyerRaySet1.
-            If FlyerRay5(i).X > FlyerRaySet1.X + 30 Then
+            ' smaller Y, measured against FlyerRaySet5.
+            If FlyerRay5(i).X > FlyerRaySet5.X + 30 Then
                 FlyerRay5(i).DR2 += 0.004361111F
             Else
                 FlyerRay5(i).DR2 = FlyerRay5(i).DR2 + 0.104666669F
@@ -305,7 +305,7 @@ Partial Friend Class Form1
             For k As Integer = 0 To 29
                 ' Same hit test and scoring as ray 4. The box is 60 wide in each axis, from -56 to
                 ' 4.
-                If (Bee1(k).Active And Bee1(k).BonBon = 0) Then
+                If (FlyerRay5(i).Active And Bee1(k).Active And Bee1(k).BonBon = 0) Then
                     If -56 <= (Bee1(k).X - FlyerRay5(i).X) And (Bee1(k).X - FlyerRay5(i).X) <= 4 Then
                         If -56 <= (Bee1(k).Y - FlyerRay5(i).Y) And (Bee1(k).Y - FlyerRay5(i).Y) <= 4 Then
                             BonBonBee1(k)
@@ -443,8 +443,8 @@ Partial Friend Class Form1
                 FlyerRay6(i).X = FlyerRay6(i).X + CInt(FlyerRay6(i).AddCnt * Math.Cos(FlyerRay6(i).DR2))
                 FlyerRay6(i).Y = FlyerRay6(i).Y + CInt(FlyerRay6(i).AddCnt * Math.Sin(FlyerRay6(i).DR2))
             End If
-            ' Same turn rule and direction as ray 4, measured against FlyerRaySet2.
-            If FlyerRay6(i).X > FlyerRaySet2.X + 30 Then
+            ' Same turn rule and direction as ray 4, measured against FlyerRaySet6.
+            If FlyerRay6(i).X > FlyerRaySet6.X + 30 Then
                 FlyerRay6(i).DR2 -= 0.004361111F
             Else
                 FlyerRay6(i).DR2 = FlyerRay6(i).DR2 - 0.104666669F
@@ -452,7 +452,7 @@ Partial Friend Class Form1
             If FlyerRay6(i).X >= 660 Then FlyerRay6(i).Active = 0
             For k As Integer = 0 To 29
                 ' Same hit test and scoring as ray 4.
-                If (Bee1(k).Active And Bee1(k).BonBon = 0) Then
+                If (FlyerRay6(i).Active And Bee1(k).Active And Bee1(k).BonBon = 0) Then
                     If -56 <= (Bee1(k).X - FlyerRay6(i).X) And (Bee1(k).X - FlyerRay6(i).X) <= 4 Then
                         If -56 <= (Bee1(k).Y - FlyerRay6(i).Y) And (Bee1(k).Y - FlyerRay6(i).Y) <= 4 Then
                             BonBonBee1(k)

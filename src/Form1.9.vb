@@ -96,7 +96,7 @@ Partial Friend Class Form1
                     Bee1(cn).Y -= 1
                 End If
                 If Bee1(cn).Mt >= 21 And Bee1(cn).Mt <= 30 Then
-                    Bee1(cn).X += 4
+                    Bee1(cn).X -= 4
                     Bee1(cn).Y -= 2
                 End If
                 If Bee1(cn).Mt >= 31 And Bee1(cn).Mt <= 40 Then

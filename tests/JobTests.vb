@@ -27,8 +27,11 @@ Public Class JobTests
             Timer_Renamed = 200
             Tick(f.tmrMain1)
             Assert.Equal(Colour(f.picTitle3), Pixel(f, 635, 355))
+            Dim shown = f.picGame.Image
             Tick(f.tmrMain1)
             Assert.Equal(Colour(f.picBack0), Pixel(f, 635, 355))
+            ' The frame replaced is released.
+            Assert.Throws(Of ArgumentException)(Function() shown.Width)
         Finally
             f.Close()
         End Try
@@ -162,6 +165,13 @@ Public Class JobTests
             Bee1(2).Y = 240
             Tick(f.tmrMain1)
             Assert.Equal(Colour(f.picBee1), Pixel(f, 430, 270))
+            ' Bee 0 exploding shows its explosion, and its sprite is not drawn over it.
+            Bee1(0).X = 300
+            Bee1(0).Y = 40
+            Bee1(0).Xinc = 0
+            Bee1(0).BonBon = 1
+            Tick(f.tmrMain1)
+            Assert.Equal(Colour(f.picBon1), Pixel(f, 310, 50))
 
             ' A bee, a bee's shot and a boss bullet touching the craft each cost a life.
             f.mnu1st.PerformClick()
@@ -174,12 +184,13 @@ Public Class JobTests
             Bee1(1).Active = 0
             Bee1(1).X = -500
             BeeVal1(5).Active = -1
-            BeeVal1(5).X = Flyer.X + 20
+            BeeVal1(5).X = Flyer.X + 30
             BeeVal1(5).Y = Flyer.Y + 10
             Tick(f.tmrMain1)
             Assert.Equal(98, Flyer.Life)
-            BeeVal1(5).Active = 0
-            BeeVal1(5).X = -500
+            ' The hit spends the shot, so it costs no more lives on the next tick.
+            Tick(f.tmrMain1)
+            Assert.Equal(98, Flyer.Life)
             Boss1_Val1(0).Active = -1
             Boss1_Val1(0).X = Flyer.X + 10
             Boss1_Val1(0).Y = Flyer.Y + 10

@@ -135,6 +135,17 @@ Public Class RuleTests
                 Next
                 Assert.Equal(-1, Bee1(nm(0)).Active)
             Next
+
+            ' Pattern 2 is pattern 1 upside down: the two keep the same X.
+            Bee(1, 640, 20)
+            Bee(2, 640, 300)
+            Bee1(1).Mt = 0
+            Bee1(2).Mt = 0
+            For t = 1 To 30
+                f.MoveBee1(1, 1)
+                f.MoveBee1(2, 2)
+            Next
+            Assert.Equal(Bee1(1).X, Bee1(2).X)
         Finally
             f.Close()
         End Try
@@ -362,6 +373,32 @@ Public Class RuleTests
             Next
             Assert.All(Boss1_Val7, Sub(b) Assert.Equal(-1, b.Active))
             Assert.Equal(0, Boss1.Boss_Val7_St)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EachBossRaySetExplodesBeesWithItsOwnLiveRaysOnly()
+        Dim f = Open()
+        Try
+            Dim rays = {BossRay1, BossRay2, BossRay3, BossRay4, BossRay5, BossRay6}
+            Dim moves As Action() = {Sub() f.Move_BossRay1(0), Sub() f.Move_BossRay2(0), Sub() f.Move_BossRay3(0),
+                                     Sub() f.Move_BossRay4(0), Sub() f.Move_BossRay5(0), Sub() f.Move_BossRay6(0)}
+            For n = 0 To 5
+                For Each live In {-1, 0}
+                    Bee(20, 200, 100)
+                    Bee1(20).BonBon = 0
+                    rays(n)(7).Active = live
+                    rays(n)(7).AddCnt = 0
+                    rays(n)(7).X = 220
+                    rays(n)(7).Y = 120
+                    moves(n)()
+                    Assert.True(Bee1(20).BonBon = -live, "set " & (n + 1) & ", Active " & live)
+                    rays(n)(7).Active = 0
+                    rays(n)(7).X = -500
+                Next
+            Next
         Finally
             f.Close()
         End Try
