@@ -428,7 +428,7 @@ Partial Friend Class Form1
             FlyerRaySet6_Active = 0
         End If
     End Sub
-    Public Sub Put_Fray6(ByRef i)
+    Public Sub Put_FRay6(ByRef i)
         If FlyerRay6(i).Active = 0 Then
             FlyerRay6(i).Active = -1
             FlyerRay6(i).Y = FlyerRaySet6.Y + 17.0 + 4.0
@@ -437,7 +437,7 @@ Partial Friend Class Form1
             FlyerRay6(i).DR2 = 3.14
         End If
     End Sub
-    Public Sub Move_Fray6(ByRef i)
+    Public Sub Move_FRay6(ByRef i)
         For i = 0 To 30
             If FlyerRay6(i).Active = -1 Then
                 FlyerRay6(i).X = FlyerRay6(i).X + CInt(FlyerRay6(i).AddCnt * Math.Cos(FlyerRay6(i).DR2))

@@ -237,10 +237,10 @@ Partial Class Form1
 
     End Sub
 
-    Private Sub PictureBox1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picBee1t.Click
+    Private Sub picBee1t_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picBee1t.Click
 
     End Sub
-    Private Sub PictureBox1_Click_3(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picBee2t.Click
+    Private Sub picBee2t_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picBee2t.Click
 
     End Sub
 

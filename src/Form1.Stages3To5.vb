@@ -6,7 +6,7 @@ Partial Friend Class Form1
     ''' back4 (tmrMain5). It runs all eight Val36 fire moves and sets, and it uses bees 7 and 8 for
     ''' the boss entrance.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMain4.Tick, tmrMain5.Tick
+    Private Sub tmrMain4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMain4.Tick, tmrMain5.Tick
         ' Back_No must be set before DisplayImage on every tick, because both handlers share this
         ' field.
         Back_No = 4
