@@ -46,10 +46,10 @@ Partial Class Form1
     Public WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
     Friend WithEvents picVall1 As System.Windows.Forms.PictureBox
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents picTitle0 As System.Windows.Forms.PictureBox
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutBox1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents picMyRay1 As System.Windows.Forms.PictureBox
     Friend WithEvents picBee1t As System.Windows.Forms.PictureBox
     Friend WithEvents picBee2t As System.Windows.Forms.PictureBox

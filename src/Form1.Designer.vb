@@ -55,30 +55,30 @@ Partial Class Form1
         Me.mnuPlay = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnu1st = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnu2st = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem5 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu3st = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu4st = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu5st = New System.Windows.Forms.ToolStripMenuItem()
         Me.GRAPHICToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DOTEToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuHelp = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AboutBox1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MainMenu1 = New System.Windows.Forms.MenuStrip()
-        Me.ToolStripMenuItem6 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuScreen = New System.Windows.Forms.ToolStripMenuItem()
         Me.YokoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem12 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem13 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.DToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem14 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem15 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuTwoPointOneD = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TwoPointOneDToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TwoDToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuLock = New System.Windows.Forms.ToolStripMenuItem()
         Me.LockOnONToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem16 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem17 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LockOnOFFToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuScore = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SCOREONToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SCOREOFFToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem18 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem19 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuBgm = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BGMOnToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BGMOffToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.picVall1 = New System.Windows.Forms.PictureBox()
         Me.picTitle0 = New System.Windows.Forms.PictureBox()
@@ -717,7 +717,7 @@ Partial Class Form1
         'mnuPlay
         '
         Me.mnuPlay.BackColor = System.Drawing.SystemColors.GradientInactiveCaption
-        Me.mnuPlay.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnu1st, Me.mnu2st, Me.ToolStripMenuItem3, Me.ToolStripMenuItem4, Me.ToolStripMenuItem5, Me.GRAPHICToolStripMenuItem, Me.DOTEToolStripMenuItem, Me.ToolStripMenuItem1, Me.mnuExit})
+        Me.mnuPlay.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnu1st, Me.mnu2st, Me.mnu3st, Me.mnu4st, Me.mnu5st, Me.GRAPHICToolStripMenuItem, Me.DOTEToolStripMenuItem, Me.ToolStripSeparator1, Me.mnuExit})
         Me.mnuPlay.ForeColor = System.Drawing.SystemColors.ControlText
         Me.mnuPlay.ImageTransparentColor = System.Drawing.Color.White
         Me.mnuPlay.Name = "mnuPlay"
@@ -736,23 +736,23 @@ Partial Class Form1
         Me.mnu2st.Size = New System.Drawing.Size(153, 22)
         Me.mnu2st.Text = "GAME START 2"
         '
-        'ToolStripMenuItem3
+        'mnu3st
         '
-        Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Size = New System.Drawing.Size(153, 22)
-        Me.ToolStripMenuItem3.Text = "GAME START 3"
+        Me.mnu3st.Name = "mnu3st"
+        Me.mnu3st.Size = New System.Drawing.Size(153, 22)
+        Me.mnu3st.Text = "GAME START 3"
         '
-        'ToolStripMenuItem4
+        'mnu4st
         '
-        Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Size = New System.Drawing.Size(153, 22)
-        Me.ToolStripMenuItem4.Text = "GAME START 4"
+        Me.mnu4st.Name = "mnu4st"
+        Me.mnu4st.Size = New System.Drawing.Size(153, 22)
+        Me.mnu4st.Text = "GAME START 4"
         '
-        'ToolStripMenuItem5
+        'mnu5st
         '
-        Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Size = New System.Drawing.Size(153, 22)
-        Me.ToolStripMenuItem5.Text = "GAME START 5"
+        Me.mnu5st.Name = "mnu5st"
+        Me.mnu5st.Size = New System.Drawing.Size(153, 22)
+        Me.mnu5st.Text = "GAME START 5"
         '
         'GRAPHICToolStripMenuItem
         '
@@ -766,10 +766,10 @@ Partial Class Form1
         Me.DOTEToolStripMenuItem.Size = New System.Drawing.Size(153, 22)
         Me.DOTEToolStripMenuItem.Text = "DOT E"
         '
-        'ToolStripMenuItem1
+        'ToolStripSeparator1
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(150, 6)
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(150, 6)
         '
         'mnuExit
         '
@@ -780,35 +780,35 @@ Partial Class Form1
         'mnuHelp
         '
         Me.mnuHelp.BackColor = System.Drawing.SystemColors.GradientInactiveCaption
-        Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem2})
+        Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutBox1ToolStripMenuItem})
         Me.mnuHelp.ForeColor = System.Drawing.SystemColors.ControlText
         Me.mnuHelp.ImageTransparentColor = System.Drawing.Color.White
         Me.mnuHelp.Name = "mnuHelp"
         Me.mnuHelp.Size = New System.Drawing.Size(45, 20)
         Me.mnuHelp.Text = "HELP"
         '
-        'ToolStripMenuItem2
+        'AboutBox1ToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(134, 22)
-        Me.ToolStripMenuItem2.Text = "About Box 1"
+        Me.AboutBox1ToolStripMenuItem.Name = "AboutBox1ToolStripMenuItem"
+        Me.AboutBox1ToolStripMenuItem.Size = New System.Drawing.Size(134, 22)
+        Me.AboutBox1ToolStripMenuItem.Text = "About Box 1"
         '
         'MainMenu1
         '
         Me.MainMenu1.BackColor = System.Drawing.SystemColors.GradientInactiveCaption
         Me.MainMenu1.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.MainMenu1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPlay, Me.ToolStripMenuItem6, Me.ToolStripMenuItem12, Me.ToolStripMenuItem14, Me.ToolStripMenuItem16, Me.ToolStripMenuItem18, Me.mnuHelp})
+        Me.MainMenu1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPlay, Me.mnuScreen, Me.mnuTwoPointOneD, Me.mnuLock, Me.mnuScore, Me.mnuBgm, Me.mnuHelp})
         Me.MainMenu1.Location = New System.Drawing.Point(0, 0)
         Me.MainMenu1.Name = "MainMenu1"
         Me.MainMenu1.Size = New System.Drawing.Size(638, 24)
         Me.MainMenu1.TabIndex = 15
         '
-        'ToolStripMenuItem6
+        'mnuScreen
         '
-        Me.ToolStripMenuItem6.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.YokoToolStripMenuItem, Me.TateToolStripMenuItem})
-        Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
-        Me.ToolStripMenuItem6.Size = New System.Drawing.Size(62, 20)
-        Me.ToolStripMenuItem6.Text = "SCREEN"
+        Me.mnuScreen.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.YokoToolStripMenuItem, Me.TateToolStripMenuItem})
+        Me.mnuScreen.Name = "mnuScreen"
+        Me.mnuScreen.Size = New System.Drawing.Size(62, 20)
+        Me.mnuScreen.Text = "SCREEN"
         '
         'YokoToolStripMenuItem
         '
@@ -822,56 +822,56 @@ Partial Class Form1
         Me.TateToolStripMenuItem.Size = New System.Drawing.Size(95, 22)
         Me.TateToolStripMenuItem.Text = "Tate"
         '
-        'ToolStripMenuItem12
+        'mnuTwoPointOneD
         '
-        Me.ToolStripMenuItem12.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem13, Me.DToolStripMenuItem})
-        Me.ToolStripMenuItem12.Name = "ToolStripMenuItem12"
-        Me.ToolStripMenuItem12.Size = New System.Drawing.Size(39, 20)
-        Me.ToolStripMenuItem12.Text = "2.1D"
+        Me.mnuTwoPointOneD.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TwoPointOneDToolStripMenuItem, Me.TwoDToolStripMenuItem})
+        Me.mnuTwoPointOneD.Name = "mnuTwoPointOneD"
+        Me.mnuTwoPointOneD.Size = New System.Drawing.Size(39, 20)
+        Me.mnuTwoPointOneD.Text = "2.1D"
         '
-        'ToolStripMenuItem13
+        'TwoPointOneDToolStripMenuItem
         '
-        Me.ToolStripMenuItem13.Name = "ToolStripMenuItem13"
-        Me.ToolStripMenuItem13.Size = New System.Drawing.Size(92, 22)
-        Me.ToolStripMenuItem13.Text = "2.1D"
+        Me.TwoPointOneDToolStripMenuItem.Name = "TwoPointOneDToolStripMenuItem"
+        Me.TwoPointOneDToolStripMenuItem.Size = New System.Drawing.Size(92, 22)
+        Me.TwoPointOneDToolStripMenuItem.Text = "2.1D"
         '
-        'DToolStripMenuItem
+        'TwoDToolStripMenuItem
         '
-        Me.DToolStripMenuItem.Name = "DToolStripMenuItem"
-        Me.DToolStripMenuItem.Size = New System.Drawing.Size(92, 22)
-        Me.DToolStripMenuItem.Text = "2D"
+        Me.TwoDToolStripMenuItem.Name = "TwoDToolStripMenuItem"
+        Me.TwoDToolStripMenuItem.Size = New System.Drawing.Size(92, 22)
+        Me.TwoDToolStripMenuItem.Text = "2D"
         '
-        'ToolStripMenuItem14
+        'mnuLock
         '
-        Me.ToolStripMenuItem14.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem15, Me.LockOnONToolStripMenuItem})
-        Me.ToolStripMenuItem14.Name = "ToolStripMenuItem14"
-        Me.ToolStripMenuItem14.Size = New System.Drawing.Size(46, 20)
-        Me.ToolStripMenuItem14.Text = "LOCK"
-        '
-        'ToolStripMenuItem15
-        '
-        Me.ToolStripMenuItem15.Name = "ToolStripMenuItem15"
-        Me.ToolStripMenuItem15.Size = New System.Drawing.Size(138, 22)
-        Me.ToolStripMenuItem15.Text = "Lock On ON"
+        Me.mnuLock.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LockOnONToolStripMenuItem, Me.LockOnOFFToolStripMenuItem})
+        Me.mnuLock.Name = "mnuLock"
+        Me.mnuLock.Size = New System.Drawing.Size(46, 20)
+        Me.mnuLock.Text = "LOCK"
         '
         'LockOnONToolStripMenuItem
         '
         Me.LockOnONToolStripMenuItem.Name = "LockOnONToolStripMenuItem"
         Me.LockOnONToolStripMenuItem.Size = New System.Drawing.Size(138, 22)
-        Me.LockOnONToolStripMenuItem.Text = "Lock On OFF"
+        Me.LockOnONToolStripMenuItem.Text = "Lock On ON"
         '
-        'ToolStripMenuItem16
+        'LockOnOFFToolStripMenuItem
         '
-        Me.ToolStripMenuItem16.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem17, Me.SCOREOFFToolStripMenuItem})
-        Me.ToolStripMenuItem16.Name = "ToolStripMenuItem16"
-        Me.ToolStripMenuItem16.Size = New System.Drawing.Size(55, 20)
-        Me.ToolStripMenuItem16.Text = "SCORE"
+        Me.LockOnOFFToolStripMenuItem.Name = "LockOnOFFToolStripMenuItem"
+        Me.LockOnOFFToolStripMenuItem.Size = New System.Drawing.Size(138, 22)
+        Me.LockOnOFFToolStripMenuItem.Text = "Lock On OFF"
         '
-        'ToolStripMenuItem17
+        'mnuScore
         '
-        Me.ToolStripMenuItem17.Name = "ToolStripMenuItem17"
-        Me.ToolStripMenuItem17.Size = New System.Drawing.Size(134, 22)
-        Me.ToolStripMenuItem17.Text = "SCORE ON"
+        Me.mnuScore.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SCOREONToolStripMenuItem, Me.SCOREOFFToolStripMenuItem})
+        Me.mnuScore.Name = "mnuScore"
+        Me.mnuScore.Size = New System.Drawing.Size(55, 20)
+        Me.mnuScore.Text = "SCORE"
+        '
+        'SCOREONToolStripMenuItem
+        '
+        Me.SCOREONToolStripMenuItem.Name = "SCOREONToolStripMenuItem"
+        Me.SCOREONToolStripMenuItem.Size = New System.Drawing.Size(134, 22)
+        Me.SCOREONToolStripMenuItem.Text = "SCORE ON"
         '
         'SCOREOFFToolStripMenuItem
         '
@@ -879,18 +879,18 @@ Partial Class Form1
         Me.SCOREOFFToolStripMenuItem.Size = New System.Drawing.Size(134, 22)
         Me.SCOREOFFToolStripMenuItem.Text = "SCORE OFF"
         '
-        'ToolStripMenuItem18
+        'mnuBgm
         '
-        Me.ToolStripMenuItem18.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem19, Me.BGMOffToolStripMenuItem})
-        Me.ToolStripMenuItem18.Name = "ToolStripMenuItem18"
-        Me.ToolStripMenuItem18.Size = New System.Drawing.Size(42, 20)
-        Me.ToolStripMenuItem18.Text = "BGM"
+        Me.mnuBgm.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BGMOnToolStripMenuItem, Me.BGMOffToolStripMenuItem})
+        Me.mnuBgm.Name = "mnuBgm"
+        Me.mnuBgm.Size = New System.Drawing.Size(42, 20)
+        Me.mnuBgm.Text = "BGM"
         '
-        'ToolStripMenuItem19
+        'BGMOnToolStripMenuItem
         '
-        Me.ToolStripMenuItem19.Name = "ToolStripMenuItem19"
-        Me.ToolStripMenuItem19.Size = New System.Drawing.Size(121, 22)
-        Me.ToolStripMenuItem19.Text = "BGM ON"
+        Me.BGMOnToolStripMenuItem.Name = "BGMOnToolStripMenuItem"
+        Me.BGMOnToolStripMenuItem.Size = New System.Drawing.Size(121, 22)
+        Me.BGMOnToolStripMenuItem.Text = "BGM ON"
         '
         'BGMOffToolStripMenuItem
         '

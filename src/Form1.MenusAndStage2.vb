@@ -186,23 +186,23 @@ Partial Class Form1
         Tate_On = 1
     End Sub
 
-    Private Sub ToolStripMenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem13.Click
+    Private Sub TwoPointOneDToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TwoPointOneDToolStripMenuItem.Click
         P_2_1_ds = 1
     End Sub
 
-    Private Sub DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DToolStripMenuItem.Click
+    Private Sub TwoDToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TwoDToolStripMenuItem.Click
         P_2_1_ds = 0
     End Sub
 
-    Private Sub ToolStripMenuItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem15.Click
+    Private Sub LockOnONToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LockOnONToolStripMenuItem.Click
         Lock_On = 1
     End Sub
 
-    Private Sub LockOnONToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LockOnONToolStripMenuItem.Click
+    Private Sub LockOnOFFToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LockOnOFFToolStripMenuItem.Click
         Lock_On = 0
     End Sub
 
-    Private Sub ToolStripMenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem17.Click
+    Private Sub SCOREONToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SCOREONToolStripMenuItem.Click
         Score_On = 1
     End Sub
 
@@ -210,7 +210,7 @@ Partial Class Form1
         Score_On = 0
     End Sub
 
-    Private Sub ToolStripMenuItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem19.Click
+    Private Sub BGMOnToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BGMOnToolStripMenuItem.Click
         Bgm_On = 1
     End Sub
 
@@ -218,7 +218,7 @@ Partial Class Form1
         Bgm_On = 0
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub AboutBox1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutBox1ToolStripMenuItem.Click
 
         ' Show is modeless, so the game timers keep running while this dialog is open.
         Dialog1.Show()
@@ -244,7 +244,7 @@ Partial Class Form1
 
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub ToolStripSeparator1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSeparator1.Click
 
     End Sub
 
@@ -717,7 +717,7 @@ Partial Class Form1
     ''' <summary>
     ''' This is the same reset, with tmrMain3 and bgm03.
     ''' </summary>
-    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
+    Private Sub mnu3st_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu3st.Click
         Call InitFlyer()
 
 
@@ -739,7 +739,7 @@ Partial Class Form1
     ''' <summary>
     ''' This is the same reset, with tmrMain4 and bgm04.
     ''' </summary>
-    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
+    Private Sub mnu4st_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu4st.Click
         Call InitFlyer()
 
         Call InitGame()
@@ -759,7 +759,7 @@ Partial Class Form1
     ''' <summary>
     ''' This is the same reset, with tmrMain5 and bgm05.
     ''' </summary>
-    Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
+    Private Sub mnu5st_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu5st.Click
         Call InitFlyer()
 
         Call InitGame()

@@ -19,9 +19,9 @@ Partial Friend Class Form1
     Friend WithEvents picBoss4 As System.Windows.Forms.PictureBox
     Friend WithEvents picBoss5 As System.Windows.Forms.PictureBox
     Friend WithEvents picBack4 As System.Windows.Forms.PictureBox
-    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu3st As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu4st As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu5st As System.Windows.Forms.ToolStripMenuItem
     ''' <summary>
     ''' A Windows Forms Timer raises Tick on the UI thread. Handlers can touch controls directly,
     ''' and two enabled timers take turns on that thread rather than running at the same time.
@@ -31,10 +31,10 @@ Partial Friend Class Form1
     Friend WithEvents tmrMain4 As System.Windows.Forms.Timer
     Friend WithEvents tmrMain1 As System.Windows.Forms.Timer
     Friend WithEvents tmrMain5 As System.Windows.Forms.Timer
-    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuScreen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTwoPointOneD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TwoDToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TwoPointOneDToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents picSbf1 As System.Windows.Forms.PictureBox
     ''' <summary>
     ''' The three lock pictures are separate fields. Code that shows or hides them must name each
@@ -43,11 +43,11 @@ Partial Friend Class Form1
     Friend WithEvents picLock1_1 As System.Windows.Forms.PictureBox
     Friend WithEvents picLock1_2 As System.Windows.Forms.PictureBox
     Friend WithEvents picLock1_3 As System.Windows.Forms.PictureBox
-    Friend WithEvents ToolStripMenuItem14 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLock As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LockOnONToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem16 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem17 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LockOnOFFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuScore As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SCOREONToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SCOREOFFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lblScoreRanking As System.Windows.Forms.Label
     Friend WithEvents lblNo1 As System.Windows.Forms.Label
@@ -67,9 +67,9 @@ Partial Friend Class Form1
     Friend WithEvents txtNo7 As System.Windows.Forms.TextBox
     Friend WithEvents txtNo8 As System.Windows.Forms.TextBox
     Friend WithEvents txtScore As System.Windows.Forms.TextBox
-    Friend WithEvents ToolStripMenuItem18 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBgm As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BGMOffToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem19 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BGMOnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents YokoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 

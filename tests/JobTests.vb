@@ -41,7 +41,7 @@ Public Class JobTests
     Public Sub Job02_EachGameStartResetsAndRunsItsOwnStage()
         Dim f = Open()
         Try
-            Dim items = {f.mnu1st, f.mnu2st, f.ToolStripMenuItem3, f.ToolStripMenuItem4, f.ToolStripMenuItem5}
+            Dim items = {f.mnu1st, f.mnu2st, f.mnu3st, f.mnu4st, f.mnu5st}
             Dim timers = {f.tmrMain1, f.tmrMain2, f.tmrMain3, f.tmrMain4, f.tmrMain5}
             Dim backs = {f.picBack0, f.picBack1, f.picBack2, f.picBack3, f.picBack4}
             Dim bosses = {f.picBoss1, f.picBoss2, f.picBoss3, f.picBoss4, f.picBoss5}
@@ -274,12 +274,12 @@ Public Class JobTests
         Try
             ' With the craft stretched 10 up, its top half reaches above its plain place.
             Timer_Renamed = 300
-            f.DToolStripMenuItem.PerformClick()
+            f.TwoDToolStripMenuItem.PerformClick()
             f.myjiki1.Scy_ct_1_1 = 10
             Tick(f.tmrMain1)
             Assert.Equal(0, f.P_2_1_ds)
             Assert.Equal(Colour(f.picBack0), Pixel(f, 125, 150))
-            f.ToolStripMenuItem13.PerformClick()
+            f.TwoPointOneDToolStripMenuItem.PerformClick()
             f.myjiki1.Scy_ct_1_1 = 10
             Tick(f.tmrMain1)
             Assert.Equal(1, f.P_2_1_ds)
@@ -297,11 +297,11 @@ Public Class JobTests
             Bee1(20).Active = -1
             Bee1(20).X = 300
             Bee1(20).Y = 60
-            f.LockOnONToolStripMenuItem.PerformClick()
+            f.LockOnOFFToolStripMenuItem.PerformClick()
             Tick(f.tmrMain1)
             Assert.Equal(0, f.Lock_On)
             Assert.Equal(0, YellowPixels(f))
-            f.ToolStripMenuItem15.PerformClick()
+            f.LockOnONToolStripMenuItem.PerformClick()
             Tick(f.tmrMain1)
             Assert.Equal(1, f.Lock_On)
             Assert.True(YellowPixels(f) > 0)
@@ -329,7 +329,7 @@ Public Class JobTests
             Timer_Renamed = 200
             Tick(f.tmrMain1, 2)
             Assert.False(f.txtScore.Visible)
-            f.ToolStripMenuItem17.PerformClick()
+            f.SCOREONToolStripMenuItem.PerformClick()
             Timer_Renamed = 200
             Tick(f.tmrMain1)
             Assert.False(f.txtScore.Visible)
@@ -346,11 +346,11 @@ Public Class JobTests
         Try
             f.BGMOffToolStripMenuItem.PerformClick()
             Assert.Equal(0, f.Bgm_On)
-            f.ToolStripMenuItem3.PerformClick()
-            f.ToolStripMenuItem19.PerformClick()
+            f.mnu3st.PerformClick()
+            f.BGMOnToolStripMenuItem.PerformClick()
             Assert.Equal(1, f.Bgm_On)
             ' The stage's music is read from the program's folder, where Form1_Load went.
-            f.ToolStripMenuItem3.PerformClick()
+            f.mnu3st.PerformClick()
             Assert.True(IO.File.Exists("sound/bgm03.wav"))
             f.tmrMain3.Enabled = False
         Finally
@@ -362,7 +362,7 @@ Public Class JobTests
     Public Sub Job12_AboutGraphicAndDotEOpenBesideTheGameAndCloseAgain()
         Dim f = Open()
         Try
-            f.ToolStripMenuItem2.PerformClick()
+            f.AboutBox1ToolStripMenuItem.PerformClick()
             f.GRAPHICToolStripMenuItem.PerformClick()
             f.DOTEToolStripMenuItem.PerformClick()
             Dim d1 = Opened(Of Dialog1)()
@@ -377,7 +377,7 @@ Public Class JobTests
             d2.OK_Button.PerformClick()
             d3.OK_Button.PerformClick()
             Assert.True(d1.IsDisposed And d2.IsDisposed And d3.IsDisposed)
-            f.ToolStripMenuItem2.PerformClick()
+            f.AboutBox1ToolStripMenuItem.PerformClick()
             Opened(Of Dialog1)().Close()
         Finally
             f.Close()
