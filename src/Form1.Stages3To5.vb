@@ -47,21 +47,21 @@ Partial Friend Class Form1
         'Beeを、時刻でコントロールして出現させる。'
         'BeeShotを、Beeに生成させる。'
         'BeeShot移動は、Bee移動で、行われる。'
-        Dim dfdf2 As Integer
-        Dim dfdf3 As Integer
-        Dim dfdf4 As Integer
+        Dim ii As Integer
+        Dim jj As Integer
+        Dim kk As Integer
 
         ' These run every tick whatever the schedule, before the counter advances. Anything set
         ' later in this tick is first handled on the next tick.
-        ShotBee1((dfdf2))
-        ShotBoss1_Val1(dfdf4)
-        ShotBoss1_Val3(dfdf4)
-        ShotBoss1_Val3_1(dfdf4)
-        ShotBoss1_Val3_2(dfdf4)
-        ShotBoss1_Val5(dfdf4)
-        ShotBoss1_Val5_1(dfdf4)
-        ShotBoss1_Val5_2(dfdf4)
-        ShotBoss1_Val7(dfdf4)
+        ShotBee1((ii))
+        ShotBoss1_Val1(kk)
+        ShotBoss1_Val3(kk)
+        ShotBoss1_Val3_1(kk)
+        ShotBoss1_Val3_2(kk)
+        ShotBoss1_Val5(kk)
+        ShotBoss1_Val5_1(kk)
+        ShotBoss1_Val5_2(kk)
+        ShotBoss1_Val7(kk)
 
         '************************Boss1Fire_Mov*************************'
         MoveBoss1Val36_1_1_1()
@@ -73,53 +73,53 @@ Partial Friend Class Form1
         MoveBoss1Val36_1_2_3()
         MoveBoss1Val36_1_2_4()
         '************************◆BossRay◆*****************************'
-        Move_BossRay1(dfdf3)
-        Move_BossRay2(dfdf3)
-        Move_BossRay3(dfdf3)
-        Move_BossRay4(dfdf3)
-        Move_BossRay5(dfdf3)
-        Move_BossRay6(dfdf3)
+        Move_BossRay1(jj)
+        Move_BossRay2(jj)
+        Move_BossRay3(jj)
+        Move_BossRay4(jj)
+        Move_BossRay5(jj)
+        Move_BossRay6(jj)
 
         '*********************************************************'
-        PutBoss1_Bon(dfdf3)
+        PutBoss1_Bon(jj)
 
         '************************◆Bee&Boss◆**************************'
         Timer_Renamed = Timer_Renamed + 1
         ' Windows are inclusive at both ends. Each PutBee1 line repeats on every tick of its
         ' window, and at shared edges such as 500 both windows fire.
-        If Timer_Renamed >= 300 And Timer_Renamed <= 500 Then PutBee1(0) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 500 And Timer_Renamed <= 600 Then PutBee1(1) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 500 And Timer_Renamed <= 800 Then PutBee1(3) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 500 And Timer_Renamed <= 800 Then PutBee1(4) : PutBeeBal1((dfdf2))
+        If Timer_Renamed >= 300 And Timer_Renamed <= 500 Then PutBee1(0) : PutBeeBal1((ii))
+        If Timer_Renamed >= 500 And Timer_Renamed <= 600 Then PutBee1(1) : PutBeeBal1((ii))
+        If Timer_Renamed >= 500 And Timer_Renamed <= 800 Then PutBee1(3) : PutBeeBal1((ii))
+        If Timer_Renamed >= 500 And Timer_Renamed <= 800 Then PutBee1(4) : PutBeeBal1((ii))
 
         ' Bees 16 to 22 enter 10 ticks apart, at 400 to 460 and again at 600 to 660.
-        If Timer_Renamed = 400 Or Timer_Renamed = 600 Then PutBee1(16) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 410 Or Timer_Renamed = 610 Then PutBee1(17) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 420 Or Timer_Renamed = 620 Then PutBee1(18) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 430 Or Timer_Renamed = 630 Then PutBee1(19) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 440 Or Timer_Renamed = 640 Then PutBee1(20) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 450 Or Timer_Renamed = 650 Then PutBee1(21) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 460 Or Timer_Renamed = 660 Then PutBee1(22) : PutBeeBal1((dfdf2))
+        If Timer_Renamed = 400 Or Timer_Renamed = 600 Then PutBee1(16) : PutBeeBal1((ii))
+        If Timer_Renamed = 410 Or Timer_Renamed = 610 Then PutBee1(17) : PutBeeBal1((ii))
+        If Timer_Renamed = 420 Or Timer_Renamed = 620 Then PutBee1(18) : PutBeeBal1((ii))
+        If Timer_Renamed = 430 Or Timer_Renamed = 630 Then PutBee1(19) : PutBeeBal1((ii))
+        If Timer_Renamed = 440 Or Timer_Renamed = 640 Then PutBee1(20) : PutBeeBal1((ii))
+        If Timer_Renamed = 450 Or Timer_Renamed = 650 Then PutBee1(21) : PutBeeBal1((ii))
+        If Timer_Renamed = 460 Or Timer_Renamed = 660 Then PutBee1(22) : PutBeeBal1((ii))
 
         ' Bees 23 to 29 enter on the same ticks as 16 to 22. Below, the two groups move with
         ' patterns 7 and 8.
-        If Timer_Renamed = 400 Or Timer_Renamed = 600 Then PutBee1(23) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 410 Or Timer_Renamed = 610 Then PutBee1(24) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 420 Or Timer_Renamed = 620 Then PutBee1(25) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 430 Or Timer_Renamed = 630 Then PutBee1(26) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 440 Or Timer_Renamed = 640 Then PutBee1(27) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 450 Or Timer_Renamed = 650 Then PutBee1(28) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 460 Or Timer_Renamed = 660 Then PutBee1(29) : PutBeeBal1((dfdf2))
+        If Timer_Renamed = 400 Or Timer_Renamed = 600 Then PutBee1(23) : PutBeeBal1((ii))
+        If Timer_Renamed = 410 Or Timer_Renamed = 610 Then PutBee1(24) : PutBeeBal1((ii))
+        If Timer_Renamed = 420 Or Timer_Renamed = 620 Then PutBee1(25) : PutBeeBal1((ii))
+        If Timer_Renamed = 430 Or Timer_Renamed = 630 Then PutBee1(26) : PutBeeBal1((ii))
+        If Timer_Renamed = 440 Or Timer_Renamed = 640 Then PutBee1(27) : PutBeeBal1((ii))
+        If Timer_Renamed = 450 Or Timer_Renamed = 650 Then PutBee1(28) : PutBeeBal1((ii))
+        If Timer_Renamed = 460 Or Timer_Renamed = 660 Then PutBee1(29) : PutBeeBal1((ii))
 
-        If Timer_Renamed >= 600 And Timer_Renamed <= 700 Then PutBee1(2) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 700 And Timer_Renamed <= 900 Then PutBee1(0) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1200 Then PutBee1(1) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1200 Then PutBee1(2) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1100 Then PutBee1(3) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1100 Then PutBee1(4) : PutBeeBal1((dfdf2))
+        If Timer_Renamed >= 600 And Timer_Renamed <= 700 Then PutBee1(2) : PutBeeBal1((ii))
+        If Timer_Renamed >= 700 And Timer_Renamed <= 900 Then PutBee1(0) : PutBeeBal1((ii))
+        If Timer_Renamed >= 900 And Timer_Renamed <= 1200 Then PutBee1(1) : PutBeeBal1((ii))
+        If Timer_Renamed >= 900 And Timer_Renamed <= 1200 Then PutBee1(2) : PutBeeBal1((ii))
+        If Timer_Renamed >= 900 And Timer_Renamed <= 1100 Then PutBee1(3) : PutBeeBal1((ii))
+        If Timer_Renamed >= 900 And Timer_Renamed <= 1100 Then PutBee1(4) : PutBeeBal1((ii))
 
         'Bee 8
-        If Timer_Renamed >= 1220 And Timer_Renamed <= 1270 Then PutBee1(7) : PutBeeBal1((dfdf2)) : PutBee1(8) : PutBeeBal1((dfdf2))
+        If Timer_Renamed >= 1220 And Timer_Renamed <= 1270 Then PutBee1(7) : PutBeeBal1((ii)) : PutBee1(8) : PutBeeBal1((ii))
         If Timer_Renamed >= 1300 And Timer_Renamed <= 1350 Then Bee1(7).BonBon = 0 : Bee1(8).BonBon = 0
 
         ' The boss phase lasts from 1220 to 3100 and starts on the same tick as the last bee pair.
@@ -311,33 +311,33 @@ Partial Friend Class Form1
         SetFlyerShot1()
         MoveFlyerShot1()
 
-        Dim dfdf2 As Integer
-        Dim dfdf3 As Integer
-        Dim dfdf4 As Integer
+        Dim ii As Integer
+        Dim jj As Integer
+        Dim kk As Integer
 
-        ShotBee1((dfdf2))
-        ShotBoss1_Val1(dfdf4)
-        ShotBoss1_Val3(dfdf4)
-        ShotBoss1_Val3_1(dfdf4)
-        ShotBoss1_Val3_2(dfdf4)
-        ShotBoss1_Val5(dfdf4)
-        ShotBoss1_Val5_1(dfdf4)
-        ShotBoss1_Val5_2(dfdf4)
-        ShotBoss1_Val7(dfdf4)
+        ShotBee1((ii))
+        ShotBoss1_Val1(kk)
+        ShotBoss1_Val3(kk)
+        ShotBoss1_Val3_1(kk)
+        ShotBoss1_Val3_2(kk)
+        ShotBoss1_Val5(kk)
+        ShotBoss1_Val5_1(kk)
+        ShotBoss1_Val5_2(kk)
+        ShotBoss1_Val7(kk)
 
         '************************Boss1Fire_Mov*************************'
         MoveBoss1Val36_1_1_1()
         MoveBoss1Val36_1_2_1()
         '************************◆BossRay◆*****************************'
-        Move_BossRay1(dfdf3)
-        Move_BossRay2(dfdf3)
-        Move_BossRay3(dfdf3)
-        Move_BossRay4(dfdf3)
-        Move_BossRay5(dfdf3)
-        Move_BossRay6(dfdf3)
+        Move_BossRay1(jj)
+        Move_BossRay2(jj)
+        Move_BossRay3(jj)
+        Move_BossRay4(jj)
+        Move_BossRay5(jj)
+        Move_BossRay6(jj)
 
         '*********************************************************'
-        PutBoss1_Bon(dfdf3)
+        PutBoss1_Bon(jj)
 
         '************************◆Bee&Boss◆**************************'
         'BeePut
@@ -350,36 +350,36 @@ Partial Friend Class Form1
         'Beeを、時刻でコントロールして出現させる。'
         'BeeShotを、Beeに生成させる。'
         'BeeShot移動は、Bee移動で、行われる。'
-        If Timer_Renamed >= 300 And Timer_Renamed <= 500 Then PutBee1(0) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 500 And Timer_Renamed <= 600 Then PutBee1(1) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 500 And Timer_Renamed <= 800 Then PutBee1(3) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 500 And Timer_Renamed <= 800 Then PutBee1(4) : PutBeeBal1((dfdf2))
+        If Timer_Renamed >= 300 And Timer_Renamed <= 500 Then PutBee1(0) : PutBeeBal1((ii))
+        If Timer_Renamed >= 500 And Timer_Renamed <= 600 Then PutBee1(1) : PutBeeBal1((ii))
+        If Timer_Renamed >= 500 And Timer_Renamed <= 800 Then PutBee1(3) : PutBeeBal1((ii))
+        If Timer_Renamed >= 500 And Timer_Renamed <= 800 Then PutBee1(4) : PutBeeBal1((ii))
 
-        If Timer_Renamed = 400 Or Timer_Renamed = 600 Then PutBee1(16) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 410 Or Timer_Renamed = 610 Then PutBee1(17) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 420 Or Timer_Renamed = 620 Then PutBee1(18) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 430 Or Timer_Renamed = 630 Then PutBee1(19) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 440 Or Timer_Renamed = 640 Then PutBee1(20) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 450 Or Timer_Renamed = 650 Then PutBee1(21) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 460 Or Timer_Renamed = 660 Then PutBee1(22) : PutBeeBal1((dfdf2))
+        If Timer_Renamed = 400 Or Timer_Renamed = 600 Then PutBee1(16) : PutBeeBal1((ii))
+        If Timer_Renamed = 410 Or Timer_Renamed = 610 Then PutBee1(17) : PutBeeBal1((ii))
+        If Timer_Renamed = 420 Or Timer_Renamed = 620 Then PutBee1(18) : PutBeeBal1((ii))
+        If Timer_Renamed = 430 Or Timer_Renamed = 630 Then PutBee1(19) : PutBeeBal1((ii))
+        If Timer_Renamed = 440 Or Timer_Renamed = 640 Then PutBee1(20) : PutBeeBal1((ii))
+        If Timer_Renamed = 450 Or Timer_Renamed = 650 Then PutBee1(21) : PutBeeBal1((ii))
+        If Timer_Renamed = 460 Or Timer_Renamed = 660 Then PutBee1(22) : PutBeeBal1((ii))
 
-        If Timer_Renamed = 400 Or Timer_Renamed = 600 Then PutBee1(23) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 410 Or Timer_Renamed = 610 Then PutBee1(24) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 420 Or Timer_Renamed = 620 Then PutBee1(25) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 430 Or Timer_Renamed = 630 Then PutBee1(26) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 440 Or Timer_Renamed = 640 Then PutBee1(27) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 450 Or Timer_Renamed = 650 Then PutBee1(28) : PutBeeBal1((dfdf2))
-        If Timer_Renamed = 460 Or Timer_Renamed = 660 Then PutBee1(29) : PutBeeBal1((dfdf2))
+        If Timer_Renamed = 400 Or Timer_Renamed = 600 Then PutBee1(23) : PutBeeBal1((ii))
+        If Timer_Renamed = 410 Or Timer_Renamed = 610 Then PutBee1(24) : PutBeeBal1((ii))
+        If Timer_Renamed = 420 Or Timer_Renamed = 620 Then PutBee1(25) : PutBeeBal1((ii))
+        If Timer_Renamed = 430 Or Timer_Renamed = 630 Then PutBee1(26) : PutBeeBal1((ii))
+        If Timer_Renamed = 440 Or Timer_Renamed = 640 Then PutBee1(27) : PutBeeBal1((ii))
+        If Timer_Renamed = 450 Or Timer_Renamed = 650 Then PutBee1(28) : PutBeeBal1((ii))
+        If Timer_Renamed = 460 Or Timer_Renamed = 660 Then PutBee1(29) : PutBeeBal1((ii))
 
-        If Timer_Renamed >= 600 And Timer_Renamed <= 700 Then PutBee1(2) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 700 And Timer_Renamed <= 900 Then PutBee1(0) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1200 Then PutBee1(1) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1200 Then PutBee1(2) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1100 Then PutBee1(3) : PutBeeBal1((dfdf2))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1100 Then PutBee1(4) : PutBeeBal1((dfdf2))
+        If Timer_Renamed >= 600 And Timer_Renamed <= 700 Then PutBee1(2) : PutBeeBal1((ii))
+        If Timer_Renamed >= 700 And Timer_Renamed <= 900 Then PutBee1(0) : PutBeeBal1((ii))
+        If Timer_Renamed >= 900 And Timer_Renamed <= 1200 Then PutBee1(1) : PutBeeBal1((ii))
+        If Timer_Renamed >= 900 And Timer_Renamed <= 1200 Then PutBee1(2) : PutBeeBal1((ii))
+        If Timer_Renamed >= 900 And Timer_Renamed <= 1100 Then PutBee1(3) : PutBeeBal1((ii))
+        If Timer_Renamed >= 900 And Timer_Renamed <= 1100 Then PutBee1(4) : PutBeeBal1((ii))
 
         'Bee 8
-        If Timer_Renamed >= 1220 And Timer_Renamed <= 1270 Then PutBee1(5) : PutBeeBal1((dfdf2)) : PutBee1(6) : PutBeeBal1((dfdf2))
+        If Timer_Renamed >= 1220 And Timer_Renamed <= 1270 Then PutBee1(5) : PutBeeBal1((ii)) : PutBee1(6) : PutBeeBal1((ii))
         If Timer_Renamed >= 1300 And Timer_Renamed <= 1350 Then Bee1(5).BonBon = 0 : Bee1(6).BonBon = 0
 
 
