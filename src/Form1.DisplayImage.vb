@@ -829,7 +829,7 @@ Partial Friend Class Form1
         ' The ranking is shown for 100 frames, from 3101 to 3200. The entries are Score minus
         ' steps of 10, so a Score of 500 lists 500 down to 430. The texts are refreshed even while
         ' hidden.
-        If Timer_Renamed >= 3101 And Timer_Renamed <= 3200 Then
+        If StageTick >= 3101 And StageTick <= 3200 Then
             lblScoreRanking.Visible = True
             lblNo1.Visible = True
             lblNo2.Visible = True
@@ -885,28 +885,28 @@ Partial Friend Class Form1
 
         ' Each title image lasts 50 frames, from 0 to 200. These are drawn after every sprite, so
         ' a title covers the full 640x360 frame.
-        If Timer_Renamed >= 0 And Timer_Renamed <= 50 Then
+        If StageTick >= 0 And StageTick <= 50 Then
             System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picTitle0.Image, 0, 0, 640, 360)
         End If
-        If Timer_Renamed >= 51 And Timer_Renamed <= 100 Then
+        If StageTick >= 51 And StageTick <= 100 Then
             System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picTitle1.Image, 0, 0, 640, 360)
         End If
-        If Timer_Renamed >= 101 And Timer_Renamed <= 150 Then
+        If StageTick >= 101 And StageTick <= 150 Then
             System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picTitle2.Image, 0, 0, 640, 360)
         End If
-        If Timer_Renamed >= 151 And Timer_Renamed <= 200 Then
+        If StageTick >= 151 And StageTick <= 200 Then
             System.Drawing.Graphics.FromImage(myBitmap).DrawImage(picTitle3.Image, 0, 0, 640, 360)
         End If
 
 
         ' The score is hidden during the title frames. It is shown only on the single frame where
-        ' Timer_Renamed = 201 and Score_On = 1, and after that its visibility is not changed here.
-        If Timer_Renamed >= 0 And Timer_Renamed <= 200 Then
+        ' StageTick = 201 and Score_On = 1, and after that its visibility is not changed here.
+        If StageTick >= 0 And StageTick <= 200 Then
             lblScorebk.Visible = False
             txtScore.Visible = False
         Else
             If Score_On = 1 Then
-                If Timer_Renamed = 201 Then
+                If StageTick = 201 Then
                     lblScorebk.Visible = True
                     txtScore.Visible = True
                 End If
@@ -1035,55 +1035,55 @@ Partial Friend Class Form1
         End If
 
         ' Each escort circles its Back_No = 1 anchor point with radius 12. The angle in degrees is
-        ' the multiplier times Timer_Renamed, and each pair uses opposite signs so the two escorts
+        ' the multiplier times StageTick, and each pair uses opposite signs so the two escorts
         ' turn in opposite directions. At 6 degrees per frame one turn takes 60 frames; at 4 it
         ' takes 90 and at 10 it takes 36.
         If Back_No = 2 Then
-            ' Worked example: Timer_Renamed = 15 gives an angle of 90 degrees, cos 0 and sin 1.
+            ' Worked example: StageTick = 15 gives an angle of 90 degrees, cos 0 and sin 1.
             ' Escort 0 then sits at (Px − 30, Py − 48). CInt rounds to the nearest integer, so
             ' each offset stays within −12 to 12.
-            Flyer_op(0).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(6 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(0).Y = myjiki1.Py - 60 + CInt(12 * Math.Sin(6 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(1).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(-6 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(1).Y = myjiki1.Py + 60 + CInt(12 * Math.Sin(-6 * Timer_Renamed * Math.PI / 180))
+            Flyer_op(0).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(6 * StageTick * Math.PI / 180))
+            Flyer_op(0).Y = myjiki1.Py - 60 + CInt(12 * Math.Sin(6 * StageTick * Math.PI / 180))
+            Flyer_op(1).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(-6 * StageTick * Math.PI / 180))
+            Flyer_op(1).Y = myjiki1.Py + 60 + CInt(12 * Math.Sin(-6 * StageTick * Math.PI / 180))
 
-            Flyer_op(2).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(4 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(2).Y = myjiki1.Py - 120 + CInt(12 * Math.Sin(4 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(3).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(-4 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(3).Y = myjiki1.Py + 120 + CInt(12 * Math.Sin(-4 * Timer_Renamed * Math.PI / 180))
+            Flyer_op(2).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(4 * StageTick * Math.PI / 180))
+            Flyer_op(2).Y = myjiki1.Py - 120 + CInt(12 * Math.Sin(4 * StageTick * Math.PI / 180))
+            Flyer_op(3).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(-4 * StageTick * Math.PI / 180))
+            Flyer_op(3).Y = myjiki1.Py + 120 + CInt(12 * Math.Sin(-4 * StageTick * Math.PI / 180))
         End If
         If Back_No = 3 Then
-            Flyer_op(0).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(4 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(0).Y = myjiki1.Py - 60 + CInt(12 * Math.Sin(4 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(1).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(-4 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(1).Y = myjiki1.Py + 60 + CInt(12 * Math.Sin(-4 * Timer_Renamed * Math.PI / 180))
+            Flyer_op(0).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(4 * StageTick * Math.PI / 180))
+            Flyer_op(0).Y = myjiki1.Py - 60 + CInt(12 * Math.Sin(4 * StageTick * Math.PI / 180))
+            Flyer_op(1).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(-4 * StageTick * Math.PI / 180))
+            Flyer_op(1).Y = myjiki1.Py + 60 + CInt(12 * Math.Sin(-4 * StageTick * Math.PI / 180))
 
-            Flyer_op(2).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(6 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(2).Y = myjiki1.Py - 120 + CInt(12 * Math.Sin(6 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(3).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(-6 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(3).Y = myjiki1.Py + 120 + CInt(12 * Math.Sin(-6 * Timer_Renamed * Math.PI / 180))
+            Flyer_op(2).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(6 * StageTick * Math.PI / 180))
+            Flyer_op(2).Y = myjiki1.Py - 120 + CInt(12 * Math.Sin(6 * StageTick * Math.PI / 180))
+            Flyer_op(3).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(-6 * StageTick * Math.PI / 180))
+            Flyer_op(3).Y = myjiki1.Py + 120 + CInt(12 * Math.Sin(-6 * StageTick * Math.PI / 180))
         End If
         If Back_No = 4 Then
-            Flyer_op(0).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(10 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(0).Y = myjiki1.Py - 60 + CInt(12 * Math.Sin(10 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(1).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(-10 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(1).Y = myjiki1.Py + 60 + CInt(12 * Math.Sin(-10 * Timer_Renamed * Math.PI / 180))
+            Flyer_op(0).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(10 * StageTick * Math.PI / 180))
+            Flyer_op(0).Y = myjiki1.Py - 60 + CInt(12 * Math.Sin(10 * StageTick * Math.PI / 180))
+            Flyer_op(1).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(-10 * StageTick * Math.PI / 180))
+            Flyer_op(1).Y = myjiki1.Py + 60 + CInt(12 * Math.Sin(-10 * StageTick * Math.PI / 180))
 
-            Flyer_op(2).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(6 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(2).Y = myjiki1.Py - 120 + CInt(12 * Math.Sin(6 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(3).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(-6 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(3).Y = myjiki1.Py + 120 + CInt(12 * Math.Sin(-6 * Timer_Renamed * Math.PI / 180))
+            Flyer_op(2).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(6 * StageTick * Math.PI / 180))
+            Flyer_op(2).Y = myjiki1.Py - 120 + CInt(12 * Math.Sin(6 * StageTick * Math.PI / 180))
+            Flyer_op(3).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(-6 * StageTick * Math.PI / 180))
+            Flyer_op(3).Y = myjiki1.Py + 120 + CInt(12 * Math.Sin(-6 * StageTick * Math.PI / 180))
         End If
         If Back_No = 5 Then
-            Flyer_op(0).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(6 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(0).Y = myjiki1.Py - 60 + CInt(12 * Math.Sin(6 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(1).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(-6 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(1).Y = myjiki1.Py + 60 + CInt(12 * Math.Sin(-6 * Timer_Renamed * Math.PI / 180))
+            Flyer_op(0).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(6 * StageTick * Math.PI / 180))
+            Flyer_op(0).Y = myjiki1.Py - 60 + CInt(12 * Math.Sin(6 * StageTick * Math.PI / 180))
+            Flyer_op(1).X = myjiki1.Px - 30 + CInt(12 * Math.Cos(-6 * StageTick * Math.PI / 180))
+            Flyer_op(1).Y = myjiki1.Py + 60 + CInt(12 * Math.Sin(-6 * StageTick * Math.PI / 180))
 
-            Flyer_op(2).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(10 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(2).Y = myjiki1.Py - 120 + CInt(12 * Math.Sin(10 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(3).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(-10 * Timer_Renamed * Math.PI / 180))
-            Flyer_op(3).Y = myjiki1.Py + 120 + CInt(12 * Math.Sin(-10 * Timer_Renamed * Math.PI / 180))
+            Flyer_op(2).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(10 * StageTick * Math.PI / 180))
+            Flyer_op(2).Y = myjiki1.Py - 120 + CInt(12 * Math.Sin(10 * StageTick * Math.PI / 180))
+            Flyer_op(3).X = myjiki1.Px - 60 + CInt(12 * Math.Cos(-10 * StageTick * Math.PI / 180))
+            Flyer_op(3).Y = myjiki1.Py + 120 + CInt(12 * Math.Sin(-10 * StageTick * Math.PI / 180))
         End If
 
     End Sub

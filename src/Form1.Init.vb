@@ -171,7 +171,7 @@ Partial Friend Class Form1
 
         InitFlyer()    'シューターの初期化 主人公の初期化がある
 
-        ' InitGame runs second and sets Timer_Renamed and Flyer.Score to 0 again, so its values
+        ' InitGame runs second and sets StageTick and Flyer.Score to 0 again, so its values
         ' are the ones that stand.
         InitGame()    'ゲーム関連の初期化
 
@@ -307,7 +307,7 @@ Partial Friend Class Form1
         Flyer_op(3).X = Flyer.X - 60
         Flyer_op(3).Y = Flyer.Y + 120
 
-        Timer_Renamed = 0
+        StageTick = 0
 
         Dim i As Integer
         ' VB For bounds are inclusive. 0 To 100 touches 101 shots, and each 0 To 30 below touches
@@ -415,7 +415,7 @@ Partial Friend Class Form1
 
         Back_No = 0
 
-        Timer_Renamed = 0
+        StageTick = 0
 
         ' txtScore is not written here. It shows 0 because InitFlyer set it just before.
         Flyer.Score = 0

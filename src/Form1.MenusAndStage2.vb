@@ -387,34 +387,34 @@ Partial Class Form1
         Call PutBoss1_Bon(f)
 
 
-        Timer_Renamed += 1
+        StageTick += 1
 
 
         ' Each PutBee1 call repeats on every tick of its range. Slot 0 runs at 300 to 500 and
         ' again at 700 to 900, and ranges share end ticks, so at 500 slots 0, 1, 3 and 4 are all
         ' called.
-        If Timer_Renamed >= 300 And Timer_Renamed <= 500 Then
+        If StageTick >= 300 And StageTick <= 500 Then
 
             Call PutBee1(0)
             Call PutBeeBal1((v))
 
         End If
 
-        If Timer_Renamed >= 500 And Timer_Renamed <= 600 Then
+        If StageTick >= 500 And StageTick <= 600 Then
 
             Call PutBee1(1)
             Call PutBeeBal1((v))
 
         End If
 
-        If Timer_Renamed >= 500 And Timer_Renamed <= 800 Then
+        If StageTick >= 500 And StageTick <= 800 Then
 
             Call PutBee1(3)
             Call PutBeeBal1((v))
 
         End If
 
-        If Timer_Renamed >= 500 And Timer_Renamed <= 800 Then
+        If StageTick >= 500 And StageTick <= 800 Then
 
             Call PutBee1(4)
             Call PutBeeBal1((v))
@@ -423,49 +423,49 @@ Partial Class Form1
 
         ' Slots 9 to 15 each get a single call, 10 ticks apart, first at 400 to 460 and again at
         ' 600 to 660.
-        If Timer_Renamed = 400 Or Timer_Renamed = 600 Then
+        If StageTick = 400 Or StageTick = 600 Then
 
             Call PutBee1(9)
             Call PutBeeBal1((v))
 
         End If
 
-        If Timer_Renamed = 410 Or Timer_Renamed = 610 Then
+        If StageTick = 410 Or StageTick = 610 Then
 
             Call PutBee1(10)
             Call PutBeeBal1((v))
 
         End If
 
-        If Timer_Renamed = 420 Or Timer_Renamed = 620 Then
+        If StageTick = 420 Or StageTick = 620 Then
 
             Call PutBee1(11)
             Call PutBeeBal1((v))
 
         End If
 
-        If Timer_Renamed = 430 Or Timer_Renamed = 630 Then
+        If StageTick = 430 Or StageTick = 630 Then
 
             Call PutBee1(12)
             Call PutBeeBal1((v))
 
         End If
 
-        If Timer_Renamed = 440 Or Timer_Renamed = 640 Then
+        If StageTick = 440 Or StageTick = 640 Then
 
             Call PutBee1(13)
             Call PutBeeBal1((v))
 
         End If
 
-        If Timer_Renamed = 450 Or Timer_Renamed = 650 Then
+        If StageTick = 450 Or StageTick = 650 Then
 
             Call PutBee1(14)
             Call PutBeeBal1((v))
 
         End If
 
-        If Timer_Renamed = 460 Or Timer_Renamed = 660 Then
+        If StageTick = 460 Or StageTick = 660 Then
 
             Call PutBee1(15)
             Call PutBeeBal1((v))
@@ -473,41 +473,41 @@ Partial Class Form1
         End If
 
 
-        If Timer_Renamed >= 600 And Timer_Renamed <= 700 Then
+        If StageTick >= 600 And StageTick <= 700 Then
 
             Call PutBee1(2)
             Call PutBeeBal1((v))
 
         End If
 
-        If Timer_Renamed >= 700 And Timer_Renamed <= 900 Then
+        If StageTick >= 700 And StageTick <= 900 Then
             Call PutBee1(0)
             Call PutBeeBal1((v))
 
         End If
 
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1200 Then
+        If StageTick >= 900 And StageTick <= 1200 Then
 
             Call PutBee1(1)
             Call PutBeeBal1((v))
 
         End If
 
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1200 Then
+        If StageTick >= 900 And StageTick <= 1200 Then
 
             Call PutBee1(2)
             Call PutBeeBal1((v))
 
         End If
 
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1100 Then
+        If StageTick >= 900 And StageTick <= 1100 Then
 
             Call PutBee1(3)
             Call PutBeeBal1((v))
 
         End If
 
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1100 Then
+        If StageTick >= 900 And StageTick <= 1100 Then
 
             Call PutBee1(4)
             Call PutBeeBal1((v))
@@ -517,7 +517,7 @@ Partial Class Form1
 
 
         '****ボスの動き
-        If Timer_Renamed >= 1220 And Timer_Renamed <= 3100 Then
+        If StageTick >= 1220 And StageTick <= 3100 Then
             Call MoveBoss1()
 
             ' The boss only attacks once its life has dropped to 2390 or below.
@@ -622,7 +622,7 @@ Partial Class Form1
 
 
         '****ボスの敵が消えて消滅
-        If Timer_Renamed >= 3101 Then
+        If StageTick >= 3101 Then
 
             Boss1.Y = Boss1.Y
 
@@ -644,12 +644,12 @@ Partial Class Form1
 
         ' At tick 3201 the stage resets and the counter restarts at 0, so the waves and the boss
         ' replay from the start.
-        If Timer_Renamed >= 3201 Then
+        If StageTick >= 3201 Then
             Call InitFlyer()
 
             Call InitGame()
 
-            Timer_Renamed = 0
+            StageTick = 0
 
         End If
 

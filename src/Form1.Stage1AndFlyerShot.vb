@@ -53,66 +53,66 @@ Partial Friend Class Form1
 		Move_BossRay2(jj)
 		PutBoss1_Bon(jj)
 		
-		Timer_Renamed = Timer_Renamed + 1
+		StageTick = StageTick + 1
 		
 		' Wave windows are inclusive and overlap at their edges, so at tick 500 bees 0, 1, 3 and 4
 		' are all placed.
-		If (Timer_Renamed >= 300 And Timer_Renamed <= 500) Then
+		If (StageTick >= 300 And StageTick <= 500) Then
 			PutBee1(0) : PutBeeBal1((ii))
 		End If
-		If (Timer_Renamed >= 500 And Timer_Renamed <= 600) Then
+		If (StageTick >= 500 And StageTick <= 600) Then
 			PutBee1(1) : PutBeeBal1((ii))
 		End If
-		If (Timer_Renamed >= 500 And Timer_Renamed <= 800) Then
+		If (StageTick >= 500 And StageTick <= 800) Then
 			PutBee1(3) : PutBeeBal1((ii))
 		End If
-		If (Timer_Renamed >= 500 And Timer_Renamed <= 800) Then
+		If (StageTick >= 500 And StageTick <= 800) Then
 			PutBee1(4) : PutBeeBal1((ii))
 		End If
 		
 		' Bees 9-15 enter one every 10 ticks, twice: once from tick 400 and again from tick 600.
-		If (Timer_Renamed = 400 Or Timer_Renamed = 600) Then
+		If (StageTick = 400 Or StageTick = 600) Then
 			PutBee1(9) : PutBeeBal1((ii))
 		End If
-		If (Timer_Renamed = 410 Or Timer_Renamed = 610) Then
+		If (StageTick = 410 Or StageTick = 610) Then
 			PutBee1(10) : PutBeeBal1((ii))
 		End If
-		If (Timer_Renamed = 420 Or Timer_Renamed = 620) Then
+		If (StageTick = 420 Or StageTick = 620) Then
 			PutBee1(11) : PutBeeBal1((ii))
 		End If
-		If (Timer_Renamed = 430 Or Timer_Renamed = 630) Then
+		If (StageTick = 430 Or StageTick = 630) Then
 			PutBee1(12) : PutBeeBal1((ii))
 		End If
-		If (Timer_Renamed = 440 Or Timer_Renamed = 640) Then
+		If (StageTick = 440 Or StageTick = 640) Then
 			PutBee1(13) : PutBeeBal1((ii))
 		End If
-		If (Timer_Renamed = 450 Or Timer_Renamed = 650) Then
+		If (StageTick = 450 Or StageTick = 650) Then
 			PutBee1(14) : PutBeeBal1((ii))
 		End If
-		If (Timer_Renamed = 460 Or Timer_Renamed = 660) Then
+		If (StageTick = 460 Or StageTick = 660) Then
 			PutBee1(15) : PutBeeBal1((ii))
 		End If
 		
-		If (Timer_Renamed >= 600 And Timer_Renamed <= 700) Then
+		If (StageTick >= 600 And StageTick <= 700) Then
 			PutBee1(2) : PutBeeBal1((ii))
 		End If
-		If (Timer_Renamed >= 700 And Timer_Renamed <= 900) Then
+		If (StageTick >= 700 And StageTick <= 900) Then
 			PutBee1(0) : PutBeeBal1((ii))
 		End If
-		If (Timer_Renamed >= 900 And Timer_Renamed <= 1200) Then
+		If (StageTick >= 900 And StageTick <= 1200) Then
 			PutBee1(1) : PutBeeBal1((ii))
 		End If
-		If (Timer_Renamed >= 900 And Timer_Renamed <= 1200) Then
+		If (StageTick >= 900 And StageTick <= 1200) Then
 			PutBee1(2) : PutBeeBal1((ii))
 		End If
-		If (Timer_Renamed >= 900 And Timer_Renamed <= 1100) Then
+		If (StageTick >= 900 And StageTick <= 1100) Then
 			PutBee1(3) : PutBeeBal1((ii))
 		End If
-		If (Timer_Renamed >= 900 And Timer_Renamed <= 1100) Then
+		If (StageTick >= 900 And StageTick <= 1100) Then
 			PutBee1(4) : PutBeeBal1((ii))
 		End If
 		
-		If (Timer_Renamed >= 1220 And Timer_Renamed <= 3100) Then
+		If (StageTick >= 1220 And StageTick <= 3100) Then
 			
 			MoveBoss1()
 			' Attacks only start once BossLife drops to 2390 or below. Until then the boss only
@@ -178,7 +178,7 @@ Partial Friend Class Form1
 		
 		' After the boss window the boss backs out 10 per tick until X reaches -520, and is then
 		' parked.
-		If Timer_Renamed >= 3101 Then
+		If StageTick >= 3101 Then
 			Boss1.Y =  Boss1.Y 
 			Boss1.X =  Boss1.X  - 10
 			If Boss1.X <= -520 Then
@@ -192,10 +192,10 @@ Partial Friend Class Form1
 		
 		' The stage restarts 100 ticks after the boss window closes. The bee moves below still run
 		' on this same tick, after the reset.
-		If Timer_Renamed >= 3201 Then
+		If StageTick >= 3201 Then
 			InitFlyer()
 			InitGame()
-			Timer_Renamed = 0
+			StageTick = 0
 		End If
 			
 		MoveBee1(0,0)

@@ -84,46 +84,46 @@ Partial Friend Class Form1
         PutBoss1_Bon(jj)
 
         '************************◆Bee&Boss◆**************************'
-        Timer_Renamed = Timer_Renamed + 1
+        StageTick = StageTick + 1
         ' Windows are inclusive at both ends. Each PutBee1 line repeats on every tick of its
         ' window, and at shared edges such as 500 both windows fire.
-        If Timer_Renamed >= 300 And Timer_Renamed <= 500 Then PutBee1(0) : PutBeeBal1((ii))
-        If Timer_Renamed >= 500 And Timer_Renamed <= 600 Then PutBee1(1) : PutBeeBal1((ii))
-        If Timer_Renamed >= 500 And Timer_Renamed <= 800 Then PutBee1(3) : PutBeeBal1((ii))
-        If Timer_Renamed >= 500 And Timer_Renamed <= 800 Then PutBee1(4) : PutBeeBal1((ii))
+        If StageTick >= 300 And StageTick <= 500 Then PutBee1(0) : PutBeeBal1((ii))
+        If StageTick >= 500 And StageTick <= 600 Then PutBee1(1) : PutBeeBal1((ii))
+        If StageTick >= 500 And StageTick <= 800 Then PutBee1(3) : PutBeeBal1((ii))
+        If StageTick >= 500 And StageTick <= 800 Then PutBee1(4) : PutBeeBal1((ii))
 
         ' Bees 16 to 22 enter 10 ticks apart, at 400 to 460 and again at 600 to 660.
-        If Timer_Renamed = 400 Or Timer_Renamed = 600 Then PutBee1(16) : PutBeeBal1((ii))
-        If Timer_Renamed = 410 Or Timer_Renamed = 610 Then PutBee1(17) : PutBeeBal1((ii))
-        If Timer_Renamed = 420 Or Timer_Renamed = 620 Then PutBee1(18) : PutBeeBal1((ii))
-        If Timer_Renamed = 430 Or Timer_Renamed = 630 Then PutBee1(19) : PutBeeBal1((ii))
-        If Timer_Renamed = 440 Or Timer_Renamed = 640 Then PutBee1(20) : PutBeeBal1((ii))
-        If Timer_Renamed = 450 Or Timer_Renamed = 650 Then PutBee1(21) : PutBeeBal1((ii))
-        If Timer_Renamed = 460 Or Timer_Renamed = 660 Then PutBee1(22) : PutBeeBal1((ii))
+        If StageTick = 400 Or StageTick = 600 Then PutBee1(16) : PutBeeBal1((ii))
+        If StageTick = 410 Or StageTick = 610 Then PutBee1(17) : PutBeeBal1((ii))
+        If StageTick = 420 Or StageTick = 620 Then PutBee1(18) : PutBeeBal1((ii))
+        If StageTick = 430 Or StageTick = 630 Then PutBee1(19) : PutBeeBal1((ii))
+        If StageTick = 440 Or StageTick = 640 Then PutBee1(20) : PutBeeBal1((ii))
+        If StageTick = 450 Or StageTick = 650 Then PutBee1(21) : PutBeeBal1((ii))
+        If StageTick = 460 Or StageTick = 660 Then PutBee1(22) : PutBeeBal1((ii))
 
         ' Bees 23 to 29 enter on the same ticks as 16 to 22. Below, the two groups move with
         ' patterns 7 and 8.
-        If Timer_Renamed = 400 Or Timer_Renamed = 600 Then PutBee1(23) : PutBeeBal1((ii))
-        If Timer_Renamed = 410 Or Timer_Renamed = 610 Then PutBee1(24) : PutBeeBal1((ii))
-        If Timer_Renamed = 420 Or Timer_Renamed = 620 Then PutBee1(25) : PutBeeBal1((ii))
-        If Timer_Renamed = 430 Or Timer_Renamed = 630 Then PutBee1(26) : PutBeeBal1((ii))
-        If Timer_Renamed = 440 Or Timer_Renamed = 640 Then PutBee1(27) : PutBeeBal1((ii))
-        If Timer_Renamed = 450 Or Timer_Renamed = 650 Then PutBee1(28) : PutBeeBal1((ii))
-        If Timer_Renamed = 460 Or Timer_Renamed = 660 Then PutBee1(29) : PutBeeBal1((ii))
+        If StageTick = 400 Or StageTick = 600 Then PutBee1(23) : PutBeeBal1((ii))
+        If StageTick = 410 Or StageTick = 610 Then PutBee1(24) : PutBeeBal1((ii))
+        If StageTick = 420 Or StageTick = 620 Then PutBee1(25) : PutBeeBal1((ii))
+        If StageTick = 430 Or StageTick = 630 Then PutBee1(26) : PutBeeBal1((ii))
+        If StageTick = 440 Or StageTick = 640 Then PutBee1(27) : PutBeeBal1((ii))
+        If StageTick = 450 Or StageTick = 650 Then PutBee1(28) : PutBeeBal1((ii))
+        If StageTick = 460 Or StageTick = 660 Then PutBee1(29) : PutBeeBal1((ii))
 
-        If Timer_Renamed >= 600 And Timer_Renamed <= 700 Then PutBee1(2) : PutBeeBal1((ii))
-        If Timer_Renamed >= 700 And Timer_Renamed <= 900 Then PutBee1(0) : PutBeeBal1((ii))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1200 Then PutBee1(1) : PutBeeBal1((ii))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1200 Then PutBee1(2) : PutBeeBal1((ii))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1100 Then PutBee1(3) : PutBeeBal1((ii))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1100 Then PutBee1(4) : PutBeeBal1((ii))
+        If StageTick >= 600 And StageTick <= 700 Then PutBee1(2) : PutBeeBal1((ii))
+        If StageTick >= 700 And StageTick <= 900 Then PutBee1(0) : PutBeeBal1((ii))
+        If StageTick >= 900 And StageTick <= 1200 Then PutBee1(1) : PutBeeBal1((ii))
+        If StageTick >= 900 And StageTick <= 1200 Then PutBee1(2) : PutBeeBal1((ii))
+        If StageTick >= 900 And StageTick <= 1100 Then PutBee1(3) : PutBeeBal1((ii))
+        If StageTick >= 900 And StageTick <= 1100 Then PutBee1(4) : PutBeeBal1((ii))
 
         'Bee 8
-        If Timer_Renamed >= 1220 And Timer_Renamed <= 1270 Then PutBee1(7) : PutBeeBal1((ii)) : PutBee1(8) : PutBeeBal1((ii))
-        If Timer_Renamed >= 1300 And Timer_Renamed <= 1350 Then Bee1(7).BonBon = 0 : Bee1(8).BonBon = 0
+        If StageTick >= 1220 And StageTick <= 1270 Then PutBee1(7) : PutBeeBal1((ii)) : PutBee1(8) : PutBeeBal1((ii))
+        If StageTick >= 1300 And StageTick <= 1350 Then Bee1(7).BonBon = 0 : Bee1(8).BonBon = 0
 
         ' The boss phase lasts from 1220 to 3100 and starts on the same tick as the last bee pair.
-        If Timer_Renamed >= 1220 And Timer_Renamed <= 3100 Then
+        If StageTick >= 1220 And StageTick <= 3100 Then
 
             MoveBoss1()
             ' Attack patterns and rays run only once the boss's life is at or below 2390. Above
@@ -188,7 +188,7 @@ Partial Friend Class Form1
         End If
         ' The slide runs on ticks 3101 through 3201, which is 101 steps of 10. Only a boss at X
         ' 490 or less when it starts reaches -520 and is parked before the restart.
-        If Timer_Renamed >= 3101 Then
+        If StageTick >= 3101 Then
             Boss1.Y = Boss1.Y
             Boss1.X = CShort(Boss1.X - 10)
             ' Parking at X 1000 does not end the slide. This block keeps subtracting 10 each tick
@@ -203,10 +203,10 @@ Partial Friend Class Form1
         End If
         ' The counter goes back to 0 and the next tick reads 1, so the first wave returns 300
         ' ticks later. The rest of this tick still runs after the reset.
-        If Timer_Renamed >= 3201 Then
+        If StageTick >= 3201 Then
             InitFlyer()
             InitGame()
-            Timer_Renamed = 0
+            StageTick = 0
         End If
 
 
@@ -343,50 +343,50 @@ Partial Friend Class Form1
         'BeePut
         'BeeMove
         'BossMove
-        Timer_Renamed = Timer_Renamed + 1
+        StageTick = StageTick + 1
 
 
         '**************************◆BeePut◆****************************'
         'Beeを、時刻でコントロールして出現させる。'
         'BeeShotを、Beeに生成させる。'
         'BeeShot移動は、Bee移動で、行われる。'
-        If Timer_Renamed >= 300 And Timer_Renamed <= 500 Then PutBee1(0) : PutBeeBal1((ii))
-        If Timer_Renamed >= 500 And Timer_Renamed <= 600 Then PutBee1(1) : PutBeeBal1((ii))
-        If Timer_Renamed >= 500 And Timer_Renamed <= 800 Then PutBee1(3) : PutBeeBal1((ii))
-        If Timer_Renamed >= 500 And Timer_Renamed <= 800 Then PutBee1(4) : PutBeeBal1((ii))
+        If StageTick >= 300 And StageTick <= 500 Then PutBee1(0) : PutBeeBal1((ii))
+        If StageTick >= 500 And StageTick <= 600 Then PutBee1(1) : PutBeeBal1((ii))
+        If StageTick >= 500 And StageTick <= 800 Then PutBee1(3) : PutBeeBal1((ii))
+        If StageTick >= 500 And StageTick <= 800 Then PutBee1(4) : PutBeeBal1((ii))
 
-        If Timer_Renamed = 400 Or Timer_Renamed = 600 Then PutBee1(16) : PutBeeBal1((ii))
-        If Timer_Renamed = 410 Or Timer_Renamed = 610 Then PutBee1(17) : PutBeeBal1((ii))
-        If Timer_Renamed = 420 Or Timer_Renamed = 620 Then PutBee1(18) : PutBeeBal1((ii))
-        If Timer_Renamed = 430 Or Timer_Renamed = 630 Then PutBee1(19) : PutBeeBal1((ii))
-        If Timer_Renamed = 440 Or Timer_Renamed = 640 Then PutBee1(20) : PutBeeBal1((ii))
-        If Timer_Renamed = 450 Or Timer_Renamed = 650 Then PutBee1(21) : PutBeeBal1((ii))
-        If Timer_Renamed = 460 Or Timer_Renamed = 660 Then PutBee1(22) : PutBeeBal1((ii))
+        If StageTick = 400 Or StageTick = 600 Then PutBee1(16) : PutBeeBal1((ii))
+        If StageTick = 410 Or StageTick = 610 Then PutBee1(17) : PutBeeBal1((ii))
+        If StageTick = 420 Or StageTick = 620 Then PutBee1(18) : PutBeeBal1((ii))
+        If StageTick = 430 Or StageTick = 630 Then PutBee1(19) : PutBeeBal1((ii))
+        If StageTick = 440 Or StageTick = 640 Then PutBee1(20) : PutBeeBal1((ii))
+        If StageTick = 450 Or StageTick = 650 Then PutBee1(21) : PutBeeBal1((ii))
+        If StageTick = 460 Or StageTick = 660 Then PutBee1(22) : PutBeeBal1((ii))
 
-        If Timer_Renamed = 400 Or Timer_Renamed = 600 Then PutBee1(23) : PutBeeBal1((ii))
-        If Timer_Renamed = 410 Or Timer_Renamed = 610 Then PutBee1(24) : PutBeeBal1((ii))
-        If Timer_Renamed = 420 Or Timer_Renamed = 620 Then PutBee1(25) : PutBeeBal1((ii))
-        If Timer_Renamed = 430 Or Timer_Renamed = 630 Then PutBee1(26) : PutBeeBal1((ii))
-        If Timer_Renamed = 440 Or Timer_Renamed = 640 Then PutBee1(27) : PutBeeBal1((ii))
-        If Timer_Renamed = 450 Or Timer_Renamed = 650 Then PutBee1(28) : PutBeeBal1((ii))
-        If Timer_Renamed = 460 Or Timer_Renamed = 660 Then PutBee1(29) : PutBeeBal1((ii))
+        If StageTick = 400 Or StageTick = 600 Then PutBee1(23) : PutBeeBal1((ii))
+        If StageTick = 410 Or StageTick = 610 Then PutBee1(24) : PutBeeBal1((ii))
+        If StageTick = 420 Or StageTick = 620 Then PutBee1(25) : PutBeeBal1((ii))
+        If StageTick = 430 Or StageTick = 630 Then PutBee1(26) : PutBeeBal1((ii))
+        If StageTick = 440 Or StageTick = 640 Then PutBee1(27) : PutBeeBal1((ii))
+        If StageTick = 450 Or StageTick = 650 Then PutBee1(28) : PutBeeBal1((ii))
+        If StageTick = 460 Or StageTick = 660 Then PutBee1(29) : PutBeeBal1((ii))
 
-        If Timer_Renamed >= 600 And Timer_Renamed <= 700 Then PutBee1(2) : PutBeeBal1((ii))
-        If Timer_Renamed >= 700 And Timer_Renamed <= 900 Then PutBee1(0) : PutBeeBal1((ii))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1200 Then PutBee1(1) : PutBeeBal1((ii))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1200 Then PutBee1(2) : PutBeeBal1((ii))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1100 Then PutBee1(3) : PutBeeBal1((ii))
-        If Timer_Renamed >= 900 And Timer_Renamed <= 1100 Then PutBee1(4) : PutBeeBal1((ii))
+        If StageTick >= 600 And StageTick <= 700 Then PutBee1(2) : PutBeeBal1((ii))
+        If StageTick >= 700 And StageTick <= 900 Then PutBee1(0) : PutBeeBal1((ii))
+        If StageTick >= 900 And StageTick <= 1200 Then PutBee1(1) : PutBeeBal1((ii))
+        If StageTick >= 900 And StageTick <= 1200 Then PutBee1(2) : PutBeeBal1((ii))
+        If StageTick >= 900 And StageTick <= 1100 Then PutBee1(3) : PutBeeBal1((ii))
+        If StageTick >= 900 And StageTick <= 1100 Then PutBee1(4) : PutBeeBal1((ii))
 
         'Bee 8
-        If Timer_Renamed >= 1220 And Timer_Renamed <= 1270 Then PutBee1(5) : PutBeeBal1((ii)) : PutBee1(6) : PutBeeBal1((ii))
-        If Timer_Renamed >= 1300 And Timer_Renamed <= 1350 Then Bee1(5).BonBon = 0 : Bee1(6).BonBon = 0
+        If StageTick >= 1220 And StageTick <= 1270 Then PutBee1(5) : PutBeeBal1((ii)) : PutBee1(6) : PutBeeBal1((ii))
+        If StageTick >= 1300 And StageTick <= 1350 Then Bee1(5).BonBon = 0 : Bee1(6).BonBon = 0
 
 
         'if timer= then 以降、1周期のパターン
         '例えば　時間の１０秒後だったら　timer =500 の後100(10秒分)を追加する。
 
-        If Timer_Renamed >= 1220 And Timer_Renamed <= 3100 Then
+        If StageTick >= 1220 And StageTick <= 3100 Then
 
             MoveBoss1()
             If Boss1.BossLife <= 2390 Then
@@ -435,7 +435,7 @@ Partial Friend Class Form1
             End If
 
         End If
-        If Timer_Renamed >= 3101 Then
+        If StageTick >= 3101 Then
             Boss1.Y = Boss1.Y
             Boss1.X = CShort(Boss1.X - 10)
             If Boss1.X <= -520 Then
@@ -446,10 +446,10 @@ Partial Friend Class Form1
 
             End If
         End If
-        If Timer_Renamed >= 3201 Then
+        If StageTick >= 3201 Then
             InitFlyer()
             InitGame()
-            Timer_Renamed = 0
+            StageTick = 0
         End If
 
 

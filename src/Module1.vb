@@ -198,6 +198,6 @@ Module Module1
     Public Lun, Run As Integer
 
     ' The stage's tick count.
-    Public Timer_Renamed As Integer
+    Public StageTick As Integer
 
 End Module

@@ -24,7 +24,7 @@ Public Class JobTests
             f.tmrMain1.Enabled = False
             Tick(f.tmrMain1)
             Assert.Equal(Colour(f.picTitle0), Pixel(f, 635, 355))
-            Timer_Renamed = 200
+            StageTick = 200
             Tick(f.tmrMain1)
             Assert.Equal(Colour(f.picTitle3), Pixel(f, 635, 355))
             Dim shown = f.picGame.Image
@@ -50,17 +50,17 @@ Public Class JobTests
             For n = 0 To 4
                 Flyer.X = 300
                 Flyer.Score = 7
-                Timer_Renamed = 900
+                StageTick = 900
                 items(n).PerformClick()
                 Assert.Equal(100, Flyer.X)
                 Assert.Equal(0, Flyer.Score)
-                Assert.Equal(0, Timer_Renamed)
+                Assert.Equal(0, StageTick)
                 For m = 0 To 4
                     Assert.Equal(m = n, timers(m).Enabled)
                 Next
                 timers(n).Enabled = False
 
-                Timer_Renamed = 300
+                StageTick = 300
                 Boss1.X = 200
                 Boss1.Y = 0
                 Tick(timers(n), 2)
@@ -151,7 +151,7 @@ Public Class JobTests
         Dim f = Open()
         Try
             ' Bee 0's wave opens at tick 300: it enters at the right edge, moves left and fires.
-            Timer_Renamed = 299
+            StageTick = 299
             Tick(f.tmrMain1)
             Assert.Equal(-1, Bee1(0).Active)
             Assert.Equal(640 - Bee1(0).Xinc, Bee1(0).X)
@@ -206,7 +206,7 @@ Public Class JobTests
     Public Sub Job06_TheBossEntersAttacksBurstsIsParkedAndTheStageStartsOver()
         Dim f = Open()
         Try
-            Timer_Renamed = 1219
+            StageTick = 1219
             Tick(f.tmrMain1, 2)
             Assert.Equal(634, Boss1.X)
 
@@ -237,14 +237,14 @@ Public Class JobTests
             Assert.Equal({0, 700, 1000}, {Boss1.Active, Boss1.X, Boss1.Y})
 
             ' From tick 3101 it slides off while the ranking shows, and at 3201 the stage starts over.
-            Timer_Renamed = 3100
+            StageTick = 3100
             Tick(f.tmrMain1)
             Assert.Equal(690, Boss1.X)
             Tick(f.tmrMain1)
             Assert.True(f.lblScoreRanking.Visible)
-            Timer_Renamed = 3200
+            StageTick = 3200
             Tick(f.tmrMain1)
-            Assert.Equal(0, Timer_Renamed)
+            Assert.Equal(0, StageTick)
             Assert.Equal({-1, 640, 2400}, {Boss1.Active, Boss1.X, Boss1.BossLife})
         Finally
             f.Close()
@@ -273,7 +273,7 @@ Public Class JobTests
         Dim f = Open()
         Try
             ' With the craft stretched 10 up, its top half reaches above its plain place.
-            Timer_Renamed = 300
+            StageTick = 300
             f.TwoDToolStripMenuItem.PerformClick()
             f.myjiki1.Scy_ct_1_1 = 10
             Tick(f.tmrMain1)
@@ -293,7 +293,7 @@ Public Class JobTests
     Public Sub Job09_LockOnDrawsItsLinesOnlyWhileOn()
         Dim f = Open()
         Try
-            Timer_Renamed = 300
+            StageTick = 300
             Bee1(20).Active = -1
             Bee1(20).X = 300
             Bee1(20).Y = 60
@@ -326,11 +326,11 @@ Public Class JobTests
         Dim f = Open()
         Try
             f.SCOREOFFToolStripMenuItem.PerformClick()
-            Timer_Renamed = 200
+            StageTick = 200
             Tick(f.tmrMain1, 2)
             Assert.False(f.txtScore.Visible)
             f.SCOREONToolStripMenuItem.PerformClick()
-            Timer_Renamed = 200
+            StageTick = 200
             Tick(f.tmrMain1)
             Assert.False(f.txtScore.Visible)
             Tick(f.tmrMain1)

@@ -83,7 +83,7 @@ Public Class RuleTests
         Dim f = Open()
         Try
             ' Tick 500 closes bee 0's first window and opens those of bees 1, 3 and 4.
-            Timer_Renamed = 499
+            StageTick = 499
             Tick(f.tmrMain1)
             Assert.Equal({-1, -1, -1, -1}, {Bee1(0).Active, Bee1(1).Active, Bee1(3).Active, Bee1(4).Active})
             Bee1(0).Active = 0
@@ -92,7 +92,7 @@ Public Class RuleTests
             Assert.Equal({0, -1}, {Bee1(0).Active, Bee1(1).Active})
 
             ' Bee 9 enters on tick 400 alone.
-            Timer_Renamed = 399
+            StageTick = 399
             Tick(f.tmrMain1)
             Assert.Equal(-1, Bee1(9).Active)
             Bee1(9).Active = 0
@@ -155,7 +155,7 @@ Public Class RuleTests
     Public Sub TheBossAttacksFromLife2390AndBurstsFromLife20()
         Dim f = Open()
         Try
-            Timer_Renamed = 1500
+            StageTick = 1500
             Boss1.BossLife = 2391
             Tick(f.tmrMain1)
             Assert.Equal(0, Boss1.BossShot)
@@ -178,14 +178,14 @@ Public Class RuleTests
     Public Sub TheRankingShowsFromTick3101To3200InStepsOf10()
         Dim f = Open()
         Try
-            Timer_Renamed = 3100
+            StageTick = 3100
             Tick(f.tmrMain1)
             Assert.False(f.lblScoreRanking.Visible)
             Flyer.Score = 500
             Tick(f.tmrMain1)
             Assert.True(f.lblScoreRanking.Visible And f.txtNo8.Visible)
             Assert.Equal({"500", "430"}, {f.txtNo1.Text, f.txtNo8.Text})
-            Timer_Renamed = 3200
+            StageTick = 3200
             Tick(f.tmrMain1)
             Assert.True(f.lblScoreRanking.Visible)
             Tick(f.tmrMain1)
