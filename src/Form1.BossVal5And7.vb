@@ -66,7 +66,7 @@ Partial Class Form1
         If Boss1.Boss_Val5_St = 50 Then PutBoss1_Val5(20)
 
         ' Each slot block is refilled once per 100-call cycle.
-        If Not (Boss1.Boss_Val5_St < 100) Then Boss1.Boss_Val5_St = 0
+        If Boss1.Boss_Val5_St >= 100 Then Boss1.Boss_Val5_St = 0
 
     End Sub
 
@@ -150,7 +150,7 @@ Partial Class Form1
         If Boss1.Boss_Val7_St = 40 Then PutBoss1_Val7(21)
         If Boss1.Boss_Val7_St = 50 Then PutBoss1_Val7(28)
 
-        If Not (Boss1.Boss_Val7_St < 100) Then Boss1.Boss_Val7_St = 0
+        If Boss1.Boss_Val7_St >= 100 Then Boss1.Boss_Val7_St = 0
 
     End Sub
 
@@ -241,7 +241,7 @@ Partial Class Form1
         If Boss1.Boss_Val5_1_St = 40 Then PutBoss1_Val5_1(15)
         If Boss1.Boss_Val5_1_St = 50 Then PutBoss1_Val5_1(20)
 
-        If Not (Boss1.Boss_Val5_1_St < 100) Then Boss1.Boss_Val5_1_St = 0
+        If Boss1.Boss_Val5_1_St >= 100 Then Boss1.Boss_Val5_1_St = 0
 
     End Sub
 
@@ -332,7 +332,7 @@ Partial Class Form1
         If Boss1.Boss_Val5_2_St = 40 Then PutBoss1_Val5_2(15)
         If Boss1.Boss_Val5_2_St = 50 Then PutBoss1_Val5_2(20)
 
-        If Not (Boss1.Boss_Val5_2_St < 100) Then Boss1.Boss_Val5_2_St = 0
+        If Boss1.Boss_Val5_2_St >= 100 Then Boss1.Boss_Val5_2_St = 0
 
     End Sub
 
