@@ -108,8 +108,8 @@ Partial Friend Class Form1
                     ch_fire_coin1_1_y(i, delta) = Bee1(i).Y + 22
                     ' dy runs from -17 to 25 and dx from -35 to 7. Because x subtracts dx, coin-1
                     ' shots move between 7 px left and 35 px right per tick.
-                    ch_fire_coin1_1_dy(i, delta) = Int(r.Next(22) - r.Next(22) + 4)
-                    ch_fire_coin1_1_dx(i, delta) = Int(r.Next(22) - r.Next(22) - 14)
+                    ch_fire_coin1_1_dy(i, delta) = r.Next(22) - r.Next(22) + 4
+                    ch_fire_coin1_1_dx(i, delta) = r.Next(22) - r.Next(22) - 14
                     ch_fire_coin1_1_ct(i, delta) = 0
                     ch_fire_coin1_1_active(i, delta) = 1
                 End If
@@ -117,10 +117,10 @@ Partial Friend Class Form1
                     'coin - 2
                     ch_fire_coin1_1_x(i, delta) = Bee1(i).X + 15 + 25
                     ch_fire_coin1_1_y(i, delta) = Bee1(i).Y + 15
-                    ch_fire_coin1_1_dy(i, delta) = Int(r.Next(4) - r.Next(4))
+                    ch_fire_coin1_1_dy(i, delta) = r.Next(4) - r.Next(4)
                     ' dx runs from 4 to 15 and dy from -3 to 3, so coin-2 shots move 4-15 px left
                     ' with a slight vertical drift.
-                    ch_fire_coin1_1_dx(i, delta) = Int(r.Next(12) + 4)
+                    ch_fire_coin1_1_dx(i, delta) = r.Next(12) + 4
                     ch_fire_coin1_1_ct(i, delta) = 0
                     ch_fire_coin1_1_active(i, delta) = 1
                 End If
@@ -291,8 +291,8 @@ Partial Friend Class Form1
                     'coin - 1
                     ch_boss1_fire_coin1_1_x(delta) = Boss1.X + 172 + 25
                     ch_boss1_fire_coin1_1_y(delta) = Boss1.Y + 172
-                    ch_boss1_fire_coin1_1_dy(delta) = Int(r.Next(22) - r.Next(22) + 4)
-                    ch_boss1_fire_coin1_1_dx(delta) = Int(r.Next(22) - r.Next(22) - 14)
+                    ch_boss1_fire_coin1_1_dy(delta) = r.Next(22) - r.Next(22) + 4
+                    ch_boss1_fire_coin1_1_dx(delta) = r.Next(22) - r.Next(22) - 14
                     ch_boss1_fire_coin1_1_ct(delta) = 0
                     ch_boss1_fire_coin1_1_active(delta) = 1
                 End If
@@ -300,8 +300,8 @@ Partial Friend Class Form1
                     'coin - 2
                     ch_boss1_fire_coin1_1_x(delta) = Boss1.X + 165 + 25
                     ch_boss1_fire_coin1_1_y(delta) = Boss1.Y + 165
-                    ch_boss1_fire_coin1_1_dy(delta) = Int(r.Next(4) - r.Next(4))
-                    ch_boss1_fire_coin1_1_dx(delta) = Int(r.Next(12) + 4)
+                    ch_boss1_fire_coin1_1_dy(delta) = r.Next(4) - r.Next(4)
+                    ch_boss1_fire_coin1_1_dx(delta) = r.Next(12) + 4
                     ch_boss1_fire_coin1_1_ct(delta) = 0
                     ch_boss1_fire_coin1_1_active(delta) = 1
                 End If
